@@ -1,0 +1,52 @@
+Partial Class DelayedDamagesCalc
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents _lbl_13 As System.Windows.Forms.Label
+    Public WithEvents _lbl_16 As System.Windows.Forms.Label
+    Public WithEvents _lbl_19 As System.Windows.Forms.Label
+    Public WithEvents _lbl_15 As System.Windows.Forms.Label
+    Public WithEvents _lbl_14 As System.Windows.Forms.Label
+    Public WithEvents _lbl_17 As System.Windows.Forms.Label
+    Public WithEvents _fra_1 As System.Windows.Forms.GroupBox
+    Public WithEvents _stb_TabPage1 As System.Windows.Forms.TabPage
+    Public WithEvents stb As System.Windows.Forms.TabControl
+    Public WithEvents _lbl_34 As System.Windows.Forms.Label
+    Public WithEvents _lbl_37 As System.Windows.Forms.Label
+    Public WithEvents _lbl_35 As System.Windows.Forms.Label
+    Public WithEvents _lbl_38 As System.Windows.Forms.Label
+    Public WithEvents _lbl_36 As System.Windows.Forms.Label
+    Public WithEvents _lbl_33 As System.Windows.Forms.Label
+    Public WithEvents _lbl_41 As System.Windows.Forms.Label
+    Public WithEvents _lbl_39 As System.Windows.Forms.Label
+    Public WithEvents _lbl_40 As System.Windows.Forms.Label
+    Public WithEvents _lbl_42 As System.Windows.Forms.Label
+    Public WithEvents _Lin_0 As System.Windows.Forms.Label
+    Public WithEvents _Lin_1 As System.Windows.Forms.Label
+    Public WithEvents _Lin_2 As System.Windows.Forms.Label
+    Public WithEvents _lbl_out_0 As System.Windows.Forms.Label
+    Public WithEvents _lbl_out_1 As System.Windows.Forms.Label
+    Public WithEvents _lbl_out_2 As System.Windows.Forms.Label
+    Public WithEvents _lbl_out_3 As System.Windows.Forms.Label
+    Public WithEvents _lbl_out_4 As System.Windows.Forms.Label
+    Public WithEvents _lbl_out_5 As System.Windows.Forms.Label
+    Public WithEvents _lbl_out_6 As System.Windows.Forms.Label
+    Public WithEvents _lbl_out_7 As System.Windows.Forms.Label
+    Public WithEvents fra_Main As System.Windows.Forms.Panel
+    Public WithEvents lbl_Fra As System.Windows.Forms.Label
+    Public WithEvents Lin As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents cbo As Microsoft.VisualBasic.Compatibility.VB6.ComboBoxArray
+    Public WithEvents cmdButton As Microsoft.VisualBasic.Compatibility.VB6.ButtonArray
+    Public WithEvents cmdLineBtn As Microsoft.VisualBasic.Compatibility.VB6.ButtonArray
+    Public WithEvents fra As Microsoft.VisualBasic.Compatibility.VB6.GroupBoxArray
+    Public WithEvents lbl As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents lbl_Tanto As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents lbl_cnt As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents lbl_out As Microsoft.VisualBasic.Compatibility.VB6.LabelArray
+    Public WithEvents opnBtn1 As Microsoft.VisualBasic.Compatibility.VB6.RadioButtonArray
+    Public WithEvents subMenu As Microsoft.VisualBasic.Compatibility.VB6.ToolStripMenuItemArray
+    Public WithEvents txt As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+    Public WithEvents txt_Tanto As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
+    Public WithEvents _subMenu_0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _subMenu_1 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _subMenu_2 As System.Windows.Forms.ToolStripMenuItem
+End Class
