@@ -18,6 +18,12 @@ Partial Friend Class DelayedDamagesCalc
 	<System.Diagnostics.DebuggerNonUserCode()> _
 	Public Sub New()
 		MyBase.New()
+		' Amounts are written as "\" & number and read back with CDbl, and dates are turned to text
+		' with CStr and read as yyyy/MM/dd: both hold under the Japanese culture with "\" as its
+		' currency symbol.
+		Dim culture As New System.Globalization.CultureInfo("ja-JP")
+		culture.NumberFormat.CurrencySymbol = "\"
+		System.Threading.Thread.CurrentThread.CurrentCulture = culture
 		InitializeComponent()
 	End Sub
 

@@ -222,7 +222,7 @@ Partial Friend Class DelayedDamagesCalc
                     cstStyle = grd(1).GetCellRange(.Row, .Col).StyleNew
                     ' This restores the system window background colour for a payment that is not
                     ' flagged.
-                    cstStyle.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+                    cstStyle.BackColor = System.Drawing.SystemColors.Window
                     grd(1).SetCellStyle(.Row, .Col, cstStyle)
                 End If
 

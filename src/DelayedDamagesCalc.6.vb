@@ -52,7 +52,7 @@ Partial Friend Class DelayedDamagesCalc
         pCntDay = CShort(DateDiff(Microsoft.VisualBasic.DateInterval.Day, wPointDate, pDate2) + 1)
         ' This is the last day of pDate2's month, found as the day before the 1st of the next
         ' month.
-        pCntMDays = CShort(Day(System.Date.FromOADate(DateSerial(Year(pDate2), Month(pDate2) + 1, 1).ToOADate - 1)))
+        pCntMDays = CShort(Microsoft.VisualBasic.DateAndTime.Day(System.Date.FromOADate(DateSerial(Year(pDate2), Month(pDate2) + 1, 1).ToOADate - 1)))
 
         ' A remainder as long as the end month counts as one more whole month with no days left.
         If pCntDay >= pCntMDays Then

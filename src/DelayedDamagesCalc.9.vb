@@ -366,7 +366,7 @@ Partial Class DelayedDamagesCalc
 
 				'背景色を設定
 				cssCellStyle = grd(1).GetCellRange(.Row, .Col).StyleNew
-				cssCellStyle.BackColor = System.Drawing.ColorTranslator.FromOle(&H80000005)
+				cssCellStyle.BackColor = System.Drawing.SystemColors.Window
 				'背景色セット
 				grd(1).SetCellStyle(.Row, .Col, cssCellStyle)
 			Next lngxCnt

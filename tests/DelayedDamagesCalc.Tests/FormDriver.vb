@@ -1,0 +1,73 @@
+Imports System.Reflection
+
+' Opens the form as Main does and answers its message boxes and file dialogs as a person would:
+' each answer queued with Answer is given to the next dialog that opens, and the text of every
+' message box is kept in Messages.
+Friend NotInheritable Class FormDriver
+    Implements IDisposable
+
+    Public ReadOnly Form As New Global.DelayedDamagesCalc.DelayedDamagesCalc
+    Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly m_answers As New Queue(Of Object)
+    Private WithEvents m_timer As New Timer With {.Interval = 50}
+
+    Public Sub New()
+        Form.Show()
+        Form.Activate()
+        Application.DoEvents()
+        m_timer.Start()
+    End Sub
+
+    ' A DialogResult answers a message box; a path answers a file dialog, Nothing cancels it.
+    Public Sub Answer(ParamArray answers() As Object)
+        For Each a As Object In answers
+            m_answers.Enqueue(a)
+        Next
+    End Sub
+
+    Private Sub Tick(sender As Object, e As EventArgs) Handles m_timer.Tick
+        For Each dialog As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            If dialog Is Form OrElse Not dialog.Visible Then Continue For
+            Dim answer As Object = If(m_answers.Count > 0, m_answers.Dequeue(), Nothing)
+            If dialog.GetType().Name = "MessageBoxForm" Then
+                Messages.Add(CStr(Field(dialog, "msgbox_text")))
+                dialog.DialogResult = If(answer, DialogResult.OK)
+            Else
+                Dim fileDialog As Object = Field(dialog, "owner")
+                If answer Is Nothing Then
+                    CType(Field(fileDialog, "cancelButton"), Button).PerformClick()
+                Else
+                    CType(Field(fileDialog, "fileNameComboBox"), ComboBox).Text = CStr(answer)
+                    CType(Field(fileDialog, "openSaveButton"), Button).PerformClick()
+                End If
+            End If
+        Next
+    End Sub
+
+    Private Shared Function Field(target As Object, name As String) As Object
+        Dim t As Type = target.GetType()
+        Do
+            Dim f As FieldInfo = t.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic)
+            If f IsNot Nothing Then Return f.GetValue(target)
+            t = t.BaseType
+        Loop
+    End Function
+
+    ' Fills a date row: era combo, then year, month and day in the boxes after the era-code box.
+    Public Sub EnterDate(comboIndex As Short, eraBox As Short, era As String, year As String, month As String, day As String)
+        Form.cbo(comboIndex).Text = era
+        Form.txt(eraBox + 1).Text = year
+        Form.txt(eraBox + 2).Text = month
+        Form.txt(eraBox + 3).Text = day
+    End Sub
+
+    Public Function Cell(grid As Integer, row As Integer, col As Integer) As String
+        Return CStr(If(grid = 0, Form._grd_0, Form._grd_1)(row, col))
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        m_timer.Stop()
+        Form.Dispose()
+    End Sub
+
+End Class
