@@ -437,7 +437,7 @@ Partial Friend Class DelayedDamagesCalc
 
             ' Rejoining every path segment except the last yields the folder of the chosen file.
             ' The stylesheet copy goes there so the relative href in the XML can resolve.
-            Dim Strs As String() = Split(save_xml.FileName, "\")
+            Dim Strs As String() = Split(save_xml.FileName, Path.DirectorySeparatorChar)
             Dim Sp As String = Strs(0)
             Dim i As Integer
 

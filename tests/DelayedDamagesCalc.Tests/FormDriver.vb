@@ -65,6 +65,16 @@ Friend NotInheritable Class FormDriver
         Return CStr(If(grid = 0, Form._grd_0, Form._grd_1)(row, col))
     End Function
 
+    ' The colour that the lower grid shows at the top-left corner of a cell.
+    Public Function CellColor(row As Integer, col As Integer) As System.Drawing.Color
+        Dim grid = Form._grd_1
+        Using picture As New System.Drawing.Bitmap(grid.Width, grid.Height)
+            grid.DrawToBitmap(picture, New System.Drawing.Rectangle(0, 0, grid.Width, grid.Height))
+            Dim x As Integer = Enumerable.Range(0, col).Sum(Function(c) grid.Cols(c).Width)
+            Return picture.GetPixel(x + 3, row * grid.Rows.DefaultSize + 3)
+        End Using
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         m_timer.Stop()
         Form.Dispose()
