@@ -61,6 +61,21 @@ Friend NotInheritable Class FormDriver
         Form.txt(eraBox + 3).Text = day
     End Sub
 
+    ' Types into a box through the keyboard, as a person does.
+    Public Sub Type(box As Short, keys As String)
+        Form.Activate()
+        Form.txt(box).Focus()
+        Application.DoEvents()
+        SendKeys.SendWait(keys)
+        Application.DoEvents()
+    End Sub
+
+    ' Clicks a menu item and lets the keys that it sends reach the focused box.
+    Public Sub Click(item As ToolStripMenuItem)
+        item.PerformClick()
+        Application.DoEvents()
+    End Sub
+
     Public Function Cell(grid As Integer, row As Integer, col As Integer) As String
         Return CStr(If(grid = 0, Form._grd_0, Form._grd_1)(row, col))
     End Function
