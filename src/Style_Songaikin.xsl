@@ -5,7 +5,6 @@
   <xsl:template match="/DOC/BODY">
     <html>
       <head>
-        <meta charset="utf-8" />
         <title><xsl:value-of select="TITLE" /></title>
       </head>
       <body>
