@@ -343,7 +343,6 @@ End Namespace
 Namespace C1.Win.C1FlexGrid.Util.BaseControls
 
     Public Enum BorderStyleEnum
-        None
         FixedSingle
     End Enum
 

@@ -10,7 +10,6 @@ Namespace MSXML2
     End Enum
 
     Public Interface IXMLDOMNode
-        ReadOnly Property Node As XmlNode
         Function appendChild(ByVal newChild As IXMLDOMNode) As IXMLDOMNode
         ReadOnly Property attributes As IXMLDOMNamedNodeMap
         Property Text As String
@@ -33,7 +32,7 @@ Namespace MSXML2
         End Sub
 
         Public Function setNamedItem(ByVal newItem As IXMLDOMNode) As IXMLDOMNode
-            m_attributes.SetNamedItem(newItem.Node)
+            m_attributes.SetNamedItem(CType(newItem, DOMNode).Node)
             Return newItem
         End Function
     End Class
@@ -41,14 +40,14 @@ Namespace MSXML2
     Friend Class DOMNode
         Implements IXMLDOMAttribute, IXMLDOMProcessingInstruction
 
-        Public ReadOnly Property Node As XmlNode Implements IXMLDOMNode.Node
+        Public ReadOnly Node As XmlNode
 
         Public Sub New(ByVal node As XmlNode)
             Me.Node = node
         End Sub
 
         Public Function appendChild(ByVal newChild As IXMLDOMNode) As IXMLDOMNode Implements IXMLDOMNode.appendChild
-            Node.AppendChild(newChild.Node)
+            Node.AppendChild(CType(newChild, DOMNode).Node)
             Return newChild
         End Function
 
@@ -81,7 +80,7 @@ Namespace MSXML2
         Private ReadOnly m_document As New XmlDocument
 
         Public Function appendChild(ByVal newChild As IXMLDOMNode) As IXMLDOMNode
-            m_document.AppendChild(newChild.Node)
+            m_document.AppendChild(CType(newChild, DOMNode).Node)
             Return newChild
         End Function
 

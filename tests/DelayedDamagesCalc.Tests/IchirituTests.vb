@@ -39,6 +39,23 @@ Public Class IchirituTests
     End Sub
 
     <Fact>
+    Public Sub CalculateTakesMonthlyInterestAndDailyDamagesWhenChosen()
+        Using d As New FormDriver
+            EnterLoan(d, "500000")
+            d.Form._opnBtn1_1.PerformClick()
+            d.Form._opnBtn1_5.PerformClick()
+            d.Form.txt(27).Text = "1"
+            d.Form.txt(28).Text = "3"
+            d.Form.ToolStripButton2.PerformClick()
+
+            ' 12 and 6 whole months at 1% a month; 3 sen per 100 yen a day over 183 and 182 days.
+            Assert.Equal({"\120,000.0000", "\0.0000", "\30,000.0000", "\27,450.0000", "\0.0000", "\54,600.0000"},
+                         {1, 2, 3}.SelectMany(Function(r) {d.Cell(1, r, 8), d.Cell(1, r, 9)}).ToArray())
+            Assert.Equal("\1,232,050.0000", d.Form.lbl_out(7).Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CalculateMarksAPaymentThatDiffersFromTheInstalmentInRed()
         Using d As New FormDriver
             EnterLoan(d, "300000")

@@ -59,6 +59,25 @@ Public Class RuisekiTests
     End Sub
 
     <Fact>
+    Public Sub CalculateTakesEachRowsOwnMethodAndRates()
+        Using d As New FormDriver
+            EnterFirstRepayment(d)
+            d.Form._opnBtn1_1.PerformClick()
+            d.Form._opnBtn1_5.PerformClick()
+            d.Form.txt(27).Text = "1"
+            d.Form.txt(28).Text = "3"
+            EnterSecondRepayment(d)
+            d.EnterDate(5, 21, "令和", "5", "3", "31")
+            d.Form.ToolStripButton2.PerformClick()
+
+            ' Row 1 stays yearly at 5% and 10%; the later rows take 1% a month and 3 sen a day.
+            Assert.Equal({"\50,000.0000", "\0.0000", "\72,000.0000", "\43,800.0000", "\0.0000", "\109,500.0000"},
+                         {1, 2, 3}.SelectMany(Function(r) {d.Cell(1, r, 8), d.Cell(1, r, 9)}).ToArray())
+            Assert.Equal("\1,275,300.0000", d.Form.lbl_out(7).Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CalculateNeedsAnOfferDateAfterTheLastPeriod()
         Using d As New FormDriver
             EnterFirstRepayment(d)
