@@ -177,6 +177,8 @@ Partial Class DelayedDamagesCalc
 				.Font = VB6.FontChangeSize(.Font, 12)
 				.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
 				.ImeMode = System.Windows.Forms.ImeMode.Disable
+				' Mono gives a text box a built-in menu that hides ContextMenuStrip1 until it is cleared.
+				.ContextMenu = Nothing
 				.Text = ""
 				Select Case lngLoopCnt
 					Case 0, 4, 8

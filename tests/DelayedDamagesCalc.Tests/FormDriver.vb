@@ -70,10 +70,26 @@ Friend NotInheritable Class FormDriver
         Application.DoEvents()
     End Sub
 
-    ' Clicks a menu item and lets the keys that it sends reach the focused box.
-    Public Sub Click(item As ToolStripMenuItem)
-        item.PerformClick()
-        Application.DoEvents()
+    ' Clicks with the real mouse (xdotool) at a point of a control, button 1 left or 3 right.
+    Public Sub MouseClick(control As Control, button As Integer)
+        Dim p As System.Drawing.Point = control.PointToScreen(New System.Drawing.Point(5, 5))
+        Process.Start("xdotool", String.Format("mousemove {0} {1} click {2}", p.X, p.Y, button)).WaitForExit()
+        For i As Integer = 1 To 20
+            Threading.Thread.Sleep(20)
+            Application.DoEvents()
+        Next
+    End Sub
+
+    ' Right-clicks a box and chooses an item of the menu that opens.
+    Public Sub MenuChoice(box As Short, item As ToolStripMenuItem)
+        MouseClick(Form.txt(box), 3)
+        Assert.True(Form.ContextMenuStrip1.Visible)
+        Dim p As System.Drawing.Point = Form.ContextMenuStrip1.PointToScreen(item.Bounds.Location)
+        Process.Start("xdotool", String.Format("mousemove {0} {1} click 1", p.X + 10, p.Y + 5)).WaitForExit()
+        For i As Integer = 1 To 20
+            Threading.Thread.Sleep(20)
+            Application.DoEvents()
+        Next
     End Sub
 
     Public Function Cell(grid As Integer, row As Integer, col As Integer) As String

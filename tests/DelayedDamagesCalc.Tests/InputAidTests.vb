@@ -53,16 +53,16 @@ Public Class InputAidSelectionTests
         Using d As New FormDriver
             d.Type(25, "123")
             d.Form.txt(25).SelectAll()
-            d.Click(d.Form._subMenu_1)
+            d.MenuChoice(25, d.Form._subMenu_1)
             d.Type(26, "")
-            d.Click(d.Form._subMenu_2)
+            d.MenuChoice(26, d.Form._subMenu_2)
             Assert.Equal("123", d.Form.txt(26).Text)
             d.Type(1, "12")
             d.Form.txt(1).SelectAll()
-            d.Click(d.Form._subMenu_0)
+            d.MenuChoice(1, d.Form._subMenu_0)
             Assert.Equal("", d.Form.txt(1).Text)
             d.Type(5, "")
-            d.Click(d.Form._subMenu_2)
+            d.MenuChoice(5, d.Form._subMenu_2)
             Assert.Equal("12", d.Form.txt(5).Text)
         End Using
     End Sub
