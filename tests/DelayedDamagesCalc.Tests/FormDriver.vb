@@ -70,9 +70,8 @@ Friend NotInheritable Class FormDriver
         Application.DoEvents()
     End Sub
 
-    ' Clicks with the real mouse (xdotool) at a point of a control, button 1 left or 3 right.
-    Public Sub MouseClick(control As Control, button As Integer)
-        Dim p As System.Drawing.Point = control.PointToScreen(New System.Drawing.Point(5, 5))
+    ' Clicks with the real mouse (xdotool) at a point of the screen, button 1 left or 3 right.
+    Private Shared Sub ClickAt(p As System.Drawing.Point, button As Integer)
         Process.Start("xdotool", String.Format("mousemove {0} {1} click {2}", p.X, p.Y, button)).WaitForExit()
         For i As Integer = 1 To 20
             Threading.Thread.Sleep(20)
@@ -82,14 +81,9 @@ Friend NotInheritable Class FormDriver
 
     ' Right-clicks a box and chooses an item of the menu that opens.
     Public Sub MenuChoice(box As Short, item As ToolStripMenuItem)
-        MouseClick(Form.txt(box), 3)
+        ClickAt(Form.txt(box).PointToScreen(New System.Drawing.Point(5, 5)), 3)
         Assert.True(Form.ContextMenuStrip1.Visible)
-        Dim p As System.Drawing.Point = Form.ContextMenuStrip1.PointToScreen(item.Bounds.Location)
-        Process.Start("xdotool", String.Format("mousemove {0} {1} click 1", p.X + 10, p.Y + 5)).WaitForExit()
-        For i As Integer = 1 To 20
-            Threading.Thread.Sleep(20)
-            Application.DoEvents()
-        Next
+        ClickAt(Form.ContextMenuStrip1.PointToScreen(item.Bounds.Location + New System.Drawing.Size(10, 5)), 1)
     End Sub
 
     Public Function Cell(grid As Integer, row As Integer, col As Integer) As String

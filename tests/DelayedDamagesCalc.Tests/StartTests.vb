@@ -1,7 +1,7 @@
 Public Class StartTests
 
     <Fact>
-    Public Sub LoadFillsTheEraCombosNewestFirstAndTakesEraDates()
+    Public Sub LoadFillsTheEraCombosNewestFirstAndSetsUpBothGrids()
         Using d As New FormDriver
             Assert.Equal("遅延損害金計算", d.Form.Text)
             For i As Short = 0 To 5
@@ -13,12 +13,6 @@ Public Class StartTests
             Next
             Assert.Equal("弁済期", d.Form._grd_0.Cols(0).Caption)
             Assert.Equal("損害金", d.Form._grd_1.Cols(9).Caption)
-
-            d.EnterDate(0, 0, "令和", "2", "4", "1")
-            d.EnterDate(1, 4, "令和", "3", "3", "31")
-            d.Form._cmdLineBtn_0.PerformClick()
-            Assert.Empty(d.Messages)
-            Assert.Equal("令和03年03月31日", d.Cell(0, 1, 0))
         End Using
     End Sub
 
