@@ -61,6 +61,20 @@ Friend NotInheritable Class FormDriver
         Form.txt(eraBox + 3).Text = day
     End Sub
 
+    ' Enters a due date (弁済期) and presses 追加.
+    Public Sub AddDueDate(era As String, year As String, month As String, day As String)
+        EnterDate(1, 4, era, year, month, day)
+        Form._cmdLineBtn_0.PerformClick()
+    End Sub
+
+    ' Chooses 月利 for the interest and 日歩 for the damages, then 1% a month and 3 sen a day.
+    Public Sub ChooseMonthlyInterestAndDailyDamages()
+        Form._opnBtn1_1.PerformClick()
+        Form._opnBtn1_5.PerformClick()
+        Form.txt(27).Text = "1"
+        Form.txt(28).Text = "3"
+    End Sub
+
     ' Types into a box through the keyboard, as a person does.
     Public Sub Type(box As Short, keys As String)
         Form.Activate()

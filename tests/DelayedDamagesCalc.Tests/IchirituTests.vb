@@ -5,10 +5,8 @@ Public Class IchirituTests
     ' 500,000 a time, interest 5% and damages 10% a year.
     Friend Shared Sub EnterLoan(d As FormDriver, perPayment As String)
         d.EnterDate(0, 0, "令和", "2", "4", "1")
-        d.EnterDate(1, 4, "令和", "3", "3", "31")
-        d.Form._cmdLineBtn_0.PerformClick()
-        d.EnterDate(1, 4, "令和", "3", "9", "30")
-        d.Form._cmdLineBtn_0.PerformClick()
+        d.AddDueDate("令和", "3", "3", "31")
+        d.AddDueDate("令和", "3", "9", "30")
         d.EnterDate(2, 8, "令和", "4", "3", "31")
         d.Form.txt(25).Text = "1000000"
         d.Form.txt(26).Text = perPayment
@@ -42,10 +40,7 @@ Public Class IchirituTests
     Public Sub CalculateTakesMonthlyInterestAndDailyDamagesWhenChosen()
         Using d As New FormDriver
             EnterLoan(d, "500000")
-            d.Form._opnBtn1_1.PerformClick()
-            d.Form._opnBtn1_5.PerformClick()
-            d.Form.txt(27).Text = "1"
-            d.Form.txt(28).Text = "3"
+            d.ChooseMonthlyInterestAndDailyDamages()
             d.Form.ToolStripButton2.PerformClick()
 
             ' 12 and 6 whole months at 1% a month; 3 sen per 100 yen a day over 183 and 182 days.

@@ -62,10 +62,7 @@ Public Class RuisekiTests
     Public Sub CalculateTakesEachRowsOwnMethodAndRates()
         Using d As New FormDriver
             EnterFirstRepayment(d)
-            d.Form._opnBtn1_1.PerformClick()
-            d.Form._opnBtn1_5.PerformClick()
-            d.Form.txt(27).Text = "1"
-            d.Form.txt(28).Text = "3"
+            d.ChooseMonthlyInterestAndDailyDamages()
             EnterSecondRepayment(d)
             d.EnterDate(5, 21, "令和", "5", "3", "31")
             d.Form.ToolStripButton2.PerformClick()
