@@ -33,9 +33,9 @@ Module CommonControl
 
             Buf = objFileStream.ReadLine
             stringArray = Split(Buf, ",")               'CSVファイルの項目区切り毎に配列に格納
-            ' Reading stops at the first line with fewer than two fields. A blank line therefore
+            ' Reading stops at the first line with fewer than four fields. A blank line therefore
             ' ends the table, and any rows after it are dropped.
-            If UBound(stringArray) < 1 Then             'CSVのカラム数が足りないのは無視
+            If UBound(stringArray) < 3 Then             'CSVのカラム数が足りないのは無視
                 Exit Do
             End If
             ' The four arrays stay parallel: index i describes the same era in each of them.
@@ -146,6 +146,7 @@ Module CommonControl
         Dim ln_strWTsuki As String
         Dim ln_strWHi As String
         Dim ln_strFlg As Short
+        Dim ln_dteEraEnd As Date
 
         ln_strWareki = ""
         ln_strFlg = 0
@@ -260,8 +261,8 @@ Module CommonControl
             End If
 
             If ln_strGuide < UBound(ga_strGengo) Then
-                ' In an era's last year, an omitted month becomes the month the next era starts,
-                ' and later months are rejected.
+                ' In an era's last year, an omitted month becomes the month the next era starts
+                ' (moved back below when that era starts on the 1st), and later months are rejected.
                 If Left(strDate, 4) = ga_strGengo(ln_strGuide) & Left(ga_strHani(ln_strGuide), 2) Then
                     If ln_strWTsuki = "00" Then
                         ln_strWTsuki = Mid(ga_strHani(ln_strGuide), 3, 2)
@@ -293,10 +294,12 @@ Module CommonControl
 
             If ln_strGuide < UBound(ga_strGengo) Then
                 ' The era ends the day before the next one begins. An omitted day becomes that
-                ' day, so "310508" gives "07", and the start day or later is rejected.
+                ' day, so "310508" gives "07", or the last day of the month before when the next
+                ' era starts on the 1st, and the start day or later is rejected.
                 If Left(strDate, 6) = ga_strGengo(ln_strGuide) & Left(ga_strHani(ln_strGuide), 4) Then
                     If ln_strWHi = "00" Then
-                        ln_strWHi = VB6.Format(CDbl(Mid(ga_strHani(ln_strGuide), 5, 2)) - 1, "00")
+                        ln_dteEraEnd = DateSerial(ln_strWareki, ln_strWTsuki, CDbl(Mid(ga_strHani(ln_strGuide), 5, 2)) - 1)
+                        ln_strWTsuki = VB6.Format(ln_dteEraEnd, "MM") : ln_strWHi = VB6.Format(ln_dteEraEnd, "DD")
                     ElseIf ln_strWHi >= Mid(ga_strHani(ln_strGuide), 5, 2) Then
                         fnc_Reki_Change = CStr(3)
                         Exit Function
@@ -387,11 +390,11 @@ Module CommonControl
 
         fnc_NumNvl = 0
 
-        ' DBNull is tested first because the late-bound comparison with "" is not defined for
-        ' DBNull.
+        ' DBNull is tested first because CStr is not defined for DBNull. CStr lets a number be
+        ' compared with "" as text.
         If IsDBNull(pvalNum) = True Then
             fnc_NumNvl = pdblInit
-        ElseIf pvalNum = "" Then
+        ElseIf CStr(pvalNum) = "" Then
             fnc_NumNvl = pdblInit
         Else
             ' Any other non-numeric value makes CDbl throw.

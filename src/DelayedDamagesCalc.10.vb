@@ -63,7 +63,7 @@ Partial Friend Class DelayedDamagesCalc
 
         '参照するスタイルシートを指定
         xNode(3) = xNode(2).appendChild(xmlDoc.createNode(MSXML2.DOMNodeType.NODE_ELEMENT, ELM_STYLESHEET, ""))
-        xAttr = xNode(1).attributes.setNamedItem(xmlDoc.createNode(MSXML2.DOMNodeType.NODE_ATTRIBUTE, "URI", ""))
+        xAttr = xNode(3).attributes.setNamedItem(xmlDoc.createNode(MSXML2.DOMNodeType.NODE_ATTRIBUTE, "URI", ""))
         xAttr.nodeValue = "Style_Songaikin.xsl"
 
         'ヘッダー部分

@@ -180,6 +180,7 @@ Err_Renamed:
         If IsNumeric(_txt_3.Text) = False Then _txt_3.Text = 0
         _txt_3.Text = StrConv(_txt_3.Text, VB.VbStrConv.Narrow, 0)
         If IsNumeric(_txt_5.Text) = False Then _txt_5.Text = 0
+        _txt_5.Text = StrConv(_txt_5.Text, VB.VbStrConv.Narrow, 0)
         If IsNumeric(_txt_9.Text) = False Then _txt_9.Text = 0
         _txt_9.Text = StrConv(_txt_9.Text, VB.VbStrConv.Narrow, 0)
         If IsNumeric(_txt_10.Text) = False Then _txt_10.Text = 0

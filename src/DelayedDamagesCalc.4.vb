@@ -154,7 +154,7 @@ Partial Friend Class DelayedDamagesCalc
 
             ' Buttons 0 to 2 choose the delay method, stored as 0, 1 or 2. Buttons from 3 up
             ' choose the damages method, stored as the button index and tested below as 3, 4 or 5.
-            ' If none is checked, the new slot stays 0.
+            ' If none is checked, the new slot stays 0, and a damages code of 0 gives no damages.
             For intWork1 = 0 To 2
                 If opnBtn1(intWork1).Checked = True Then
                     wIntTemp1(idx - 1) = intWork1 : Exit For
@@ -234,6 +234,8 @@ Partial Friend Class DelayedDamagesCalc
                                                       m_dteEndDate(idx), , ) + 1
                     nwkKessai = _
                         CDbl(m_dblSonKin(idx)) * CDbl(nwkSYear(idx)) * CDbl(intCntDay) / 10000#
+                Else
+                    nwkKessai = 0
                 End If                                            '↓end Changed at H9.5.26
 
                 ' Only the last index, the period built after the grid loop, has no grid row yet,

@@ -185,6 +185,8 @@ Partial Friend Class DelayedDamagesCalc
             ElseIf opnBtn1(5).Checked = True Then
                 intDay = DateDiff(DateInterval.Day, m_dteSttDate(CInt(i)), m_dteEndDate(CInt(i))) + 1
                 dblDemand = m_dblSonKin(CInt(i)) * CDbl(Me.txt(28).Text) * intDay / 10000
+            Else
+                dblDemand = 0
             End If
             With Me.grd(1)
                 .Rows.Count = i + 2

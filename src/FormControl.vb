@@ -152,11 +152,13 @@ Class FormControl
             e.Graphics.FillRectangle(b, irect)
             b.Dispose()
             'アイテム名もグレーに変更
+            sb.Dispose()
             sb = DirectCast(Brushes.Gray, SolidBrush)
         End If
 
         '文字列の描画
         e.Graphics.DrawString(cmb.Items(e.Index).ToString, e.Font, sb, e.Bounds.X + m_CmbStrXPadding, e.Bounds.Y + m_CmbStrYPadding)
+        If cmb.Enabled Then sb.Dispose()
         e.DrawFocusRectangle()
     End Sub
 
