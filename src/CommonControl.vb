@@ -140,16 +140,16 @@ Module CommonControl
     Public Function fnc_Reki_Change(ByVal strDate As String) As String
         Dim ln_lngCnt As Integer
         Dim ln_strWareki As String
-        Dim ln_strGuide As Short
-        Dim ln_strGCode As Short
+        Dim ln_intGuide As Short
+        Dim ln_intGCode As Short
         Dim ln_strWNen As String
         Dim ln_strWTsuki As String
         Dim ln_strWHi As String
-        Dim ln_strFlg As Short
+        Dim ln_intFlg As Short
         Dim ln_dteEraEnd As Date
 
         ln_strWareki = ""
-        ln_strFlg = 0
+        ln_intFlg = 0
 
         If strDate = "" Then
             fnc_Reki_Change = ""
@@ -158,7 +158,7 @@ Module CommonControl
 
         ' Remembers the slash form so the result is returned with slashes too.
         If InStr(strDate, "/") <> 0 Then
-            ln_strFlg = 1
+            ln_intFlg = 1
             strDate = Replace(strDate, "/", "")
         End If
 
@@ -191,7 +191,7 @@ Module CommonControl
                     Exit For
                 End If
             Next
-            If ln_strFlg = 1 Then
+            If ln_intFlg = 1 Then
                 ' The first four characters are the era name plus the year, which holds for
                 ' two-character era names.
                 fnc_Reki_Change = Left(ln_strWareki, 4) & "/" & Mid(ln_strWareki, 5, 2) & "/" & Mid(ln_strWareki, 7, 2)
@@ -220,27 +220,27 @@ Module CommonControl
                 End If
             End If
 
-            For ln_strGCode = 0 To UBound(ga_strGengo)
-                If Left(strDate, 2) = ga_strGengo(ln_strGCode) Then
-                    ln_strGuide = ln_strGCode
+            For ln_intGCode = 0 To UBound(ga_strGengo)
+                If Left(strDate, 2) = ga_strGengo(ln_intGCode) Then
+                    ln_intGuide = ln_intGCode
                     Exit For
                 End If
             Next
             ' The loop runs past the end only when no era name matched.
-            If ln_strGCode > UBound(ga_strGengo) Then
+            If ln_intGCode > UBound(ga_strGengo) Then
                 fnc_Reki_Change = CStr(0)
                 Exit Function
             End If
             ' The newest era has no range entry and so no upper year limit.
-            If ln_strGuide <> UBound(ga_strGengo) Then
+            If ln_intGuide <> UBound(ga_strGengo) Then
                 ' Both sides are two-digit strings, so text order matches numeric order.
-                If ln_strWNen > Left(ga_strHani(ln_strGuide), 2) Then
+                If ln_strWNen > Left(ga_strHani(ln_intGuide), 2) Then
                     fnc_Reki_Change = CStr(1)
                     Exit Function
                 End If
             End If
             ' Example: an era starting in 1989 with year "02" gives 1989 + 2 - 1 = 1990.
-            ln_strWareki = CStr(CShort(Left(ga_strSeireki(ln_strGuide), 4)) + CShort(ln_strWNen) - 1)
+            ln_strWareki = CStr(CShort(Left(ga_strSeireki(ln_intGuide), 4)) + CShort(ln_strWNen) - 1)
             If ln_strWTsuki = "" Then ln_strWTsuki = "00"
             If CDbl(ln_strWTsuki) > 12 Then
                 fnc_Reki_Change = CStr(2)
@@ -251,25 +251,25 @@ Module CommonControl
             ' month becomes the start month.
             If ln_strWNen = "01" Then
                 If ln_strWTsuki = "00" Then
-                    ln_strWTsuki = Mid(ga_strSeireki(ln_strGuide), 5, 2)
+                    ln_strWTsuki = Mid(ga_strSeireki(ln_intGuide), 5, 2)
                 Else
-                    If ln_strWTsuki < Mid(ga_strSeireki(ln_strGuide), 5, 2) Then
+                    If ln_strWTsuki < Mid(ga_strSeireki(ln_intGuide), 5, 2) Then
                         fnc_Reki_Change = CStr(2)
                         Exit Function
                     End If
                 End If
             End If
 
-            If ln_strGuide < UBound(ga_strGengo) Then
+            If ln_intGuide < UBound(ga_strGengo) Then
                 ' In an era's last year, an omitted month becomes the month the next era starts
                 ' (moved back below when that era starts on the 1st), and later months are rejected.
-                If Left(strDate, 4) = ga_strGengo(ln_strGuide) & Left(ga_strHani(ln_strGuide), 2) Then
+                If Left(strDate, 4) = ga_strGengo(ln_intGuide) & Left(ga_strHani(ln_intGuide), 2) Then
                     If ln_strWTsuki = "00" Then
-                        ln_strWTsuki = Mid(ga_strHani(ln_strGuide), 3, 2)
+                        ln_strWTsuki = Mid(ga_strHani(ln_intGuide), 3, 2)
                         ' Appending the month lets the six-character day check below also apply to
                         ' the defaulted month.
                         strDate = strDate & ln_strWTsuki
-                    ElseIf ln_strWTsuki > Mid(ga_strHani(ln_strGuide), 3, 2) Then
+                    ElseIf ln_strWTsuki > Mid(ga_strHani(ln_intGuide), 3, 2) Then
                         fnc_Reki_Change = CStr(2)
                         Exit Function
                     End If
@@ -280,11 +280,11 @@ Module CommonControl
             ' In the era's first month, an omitted day becomes the start day and earlier days are
             ' rejected.
             If ln_strWNen = "01" Then
-                If ln_strWTsuki = Mid(ga_strSeireki(ln_strGuide), 5, 2) Then
+                If ln_strWTsuki = Mid(ga_strSeireki(ln_intGuide), 5, 2) Then
                     If ln_strWHi = "00" Then
-                        ln_strWHi = Mid(ga_strSeireki(ln_strGuide), 7, 2)
+                        ln_strWHi = Mid(ga_strSeireki(ln_intGuide), 7, 2)
                     Else
-                        If ln_strWHi < Mid(ga_strSeireki(ln_strGuide), 7, 2) Then
+                        If ln_strWHi < Mid(ga_strSeireki(ln_intGuide), 7, 2) Then
                             fnc_Reki_Change = CStr(3)
                             Exit Function
                         End If
@@ -292,15 +292,15 @@ Module CommonControl
                 End If
             End If
 
-            If ln_strGuide < UBound(ga_strGengo) Then
+            If ln_intGuide < UBound(ga_strGengo) Then
                 ' The era ends the day before the next one begins. An omitted day becomes that
                 ' day, so "310508" gives "07", or the last day of the month before when the next
                 ' era starts on the 1st, and the start day or later is rejected.
-                If Left(strDate, 6) = ga_strGengo(ln_strGuide) & Left(ga_strHani(ln_strGuide), 4) Then
+                If Left(strDate, 6) = ga_strGengo(ln_intGuide) & Left(ga_strHani(ln_intGuide), 4) Then
                     If ln_strWHi = "00" Then
-                        ln_dteEraEnd = DateSerial(ln_strWareki, ln_strWTsuki, CDbl(Mid(ga_strHani(ln_strGuide), 5, 2)) - 1)
+                        ln_dteEraEnd = DateSerial(ln_strWareki, ln_strWTsuki, CDbl(Mid(ga_strHani(ln_intGuide), 5, 2)) - 1)
                         ln_strWTsuki = VB6.Format(ln_dteEraEnd, "MM") : ln_strWHi = VB6.Format(ln_dteEraEnd, "DD")
-                    ElseIf ln_strWHi >= Mid(ga_strHani(ln_strGuide), 5, 2) Then
+                    ElseIf ln_strWHi >= Mid(ga_strHani(ln_intGuide), 5, 2) Then
                         fnc_Reki_Change = CStr(3)
                         Exit Function
                     End If
@@ -316,7 +316,7 @@ Module CommonControl
                 End If
             End If
 
-            If ln_strFlg = 1 Then
+            If ln_intFlg = 1 Then
                 fnc_Reki_Change = ln_strWareki & "/" & ln_strWTsuki & "/" & ln_strWHi
             Else
                 fnc_Reki_Change = ln_strWareki & ln_strWTsuki & ln_strWHi

@@ -14,7 +14,7 @@ Partial Friend Class DelayedDamagesCalc
 	Private Sub DelayedDamagesCalc_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 		Dim Cancel As Boolean = eventArgs.Cancel
 		Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
-		On Error GoTo Err_Renamed
+		On Error GoTo Form_QueryUnload_Err
 
         If bFinished = True Then
             eventArgs.Cancel = False
@@ -24,109 +24,109 @@ Partial Friend Class DelayedDamagesCalc
         End If
 
 		Exit Sub
-Err_Renamed: 
+Form_QueryUnload_Err: 
 		MsgBox("[Form_QueryUnload]でシステムエラーが発生しました", MsgBoxStyle.OkOnly, m_conFormCaption)
 		' If the check itself raises an error, closing is allowed so the window cannot get stuck
 		' open.
 		eventArgs.Cancel = False
 	End Sub
 
-	Private Sub grd__MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _grd_1.MouseDown, _grd_0.MouseDown
-		On Error GoTo Err_Renamed
+	Private Sub grd_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _grd_1.MouseDown, _grd_0.MouseDown
+		On Error GoTo grd_MouseDown_Err
 
 		''grd_MouseDownが実行されているのかの判定用フラグを立てる
 		m_flgGrdDragMode = True
 		Exit Sub
-Err_Renamed: 
+grd_MouseDown_Err: 
 		m_flgGrdDragMode = False
 	End Sub
 
     Private Sub grd_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _grd_1.MouseMove, _grd_0.MouseMove
         ''grd_MouseDownが実行されているのかの判定
-        On Error GoTo Err_Renamed
+        On Error GoTo grd_MouseMove_Err
         If m_flgGrdDragMode = True Then
 
         End If
         Exit Sub
-Err_Renamed:
+grd_MouseMove_Err:
         m_flgGrdDragMode = False
     End Sub
 
     Private Sub grd_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _grd_1.MouseUp, _grd_0.MouseUp
         ''grd_MouseDownフラグを下ろす
-        On Error GoTo Err_Renamed
+        On Error GoTo grd_MouseUp_Err
         m_flgGrdDragMode = False
         Exit Sub
-Err_Renamed:
+grd_MouseUp_Err:
         m_flgGrdDragMode = False
     End Sub
 
-    Private Sub _grd_0_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles _grd_0.LostFocus, _grd_1.LostFocus
+    Private Sub grd_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles _grd_0.LostFocus, _grd_1.LostFocus
         ' Setting Row to -1 drops the selected row whenever either grid loses focus.
         sender.Row = -1
     End Sub
 
     Private Sub grd_BeforeMouseDown(ByVal sender As Object, ByVal e As BeforeMouseDownEventArgs) Handles _grd_0.BeforeMouseDown, _grd_1.BeforeMouseDown
         ''セル選択不可
-        On Error GoTo Err_Renamed
+        On Error GoTo grd_BeforeMouseDown_Err
 
         ' Cancel stays True until the new row and column are set. If an error occurs on the way,
         ' the click is swallowed and the grid's own selection does not run.
         e.Cancel = True
         Dim varmaxrow As Integer
-        Dim vartemp As C1.Win.C1FlexGrid.HitTestInfo
+        Dim varHitInfo As C1.Win.C1FlexGrid.HitTestInfo
 
         If sender Is _grd_0 Then
             varmaxrow = _grd_0.Rows.Count - 1
-            vartemp = sender.HitTest(e.X, e.Y)
+            varHitInfo = sender.HitTest(e.X, e.Y)
 
             ' Painting is paused while Row and Col change and turned back on below.
             _grd_0.Redraw = False
             ' HitTest gives row -1 for a point below the rows, so the last row is selected. For
             ' Rows.Count = 5, varmaxrow is 4.
-            If vartemp.Row = -1 Then
+            If varHitInfo.Row = -1 Then
                 sender.Row = varmaxrow
-            ElseIf vartemp.Row = 0 Then
+            ElseIf varHitInfo.Row = 0 Then
                 If varmaxrow = 0 Then
                     sender.Row = 0
                 Else
                     sender.Row = 1
                 End If
             Else
-                sender.Row = vartemp.Row
+                sender.Row = varHitInfo.Row
             End If
-            sender.Col = vartemp.Column
+            sender.Col = varHitInfo.Column
             ' Clearing the other grid's row keeps a selection in at most one grid.
             _grd_1.Row = - 1
             _grd_0.Redraw = True
         Else
             varmaxrow = _grd_1.Rows.Count - 1
-            vartemp = sender.HitTest(e.X, e.Y)
+            varHitInfo = sender.HitTest(e.X, e.Y)
 
             _grd_1.Redraw = False
-            If vartemp.Row = -1 Then
+            If varHitInfo.Row = -1 Then
                 sender.Row = varmaxrow
-            ElseIf vartemp.Row = 0 Then
+            ElseIf varHitInfo.Row = 0 Then
                 If varmaxrow = 0 Then
                     sender.Row = 0
                 Else
                     sender.Row = 1
                 End If
             Else
-                sender.Row = vartemp.Row
+                sender.Row = varHitInfo.Row
             End If
-            sender.Col = vartemp.Column
+            sender.Col = varHitInfo.Column
             _grd_0.Row = - 1
             _grd_1.Redraw = True
         End If
         e.Cancel = False
         Exit Sub
-Err_Renamed:
+grd_BeforeMouseDown_Err:
         MsgBox("[BeforeMouseDown]でシステムエラ－が発生しました", MsgBoxStyle.OkOnly, m_conFormCaption)
     End Sub
 
 	Private Sub stb_TabPage_Enter()
-		On Error GoTo Err_Renamed
+		On Error GoTo stb_GotFocus_Err
 
 		' Tab 0 starts at txt(0). Any other tab starts at txt(12), or at txt(16) when txt(12) is
 		' disabled.
@@ -142,7 +142,7 @@ Err_Renamed:
 		Exit Sub
 
 		
-Err_Renamed: 
+stb_GotFocus_Err: 
 		MsgBox("[stb_GotFocus]でシステムエラーが発生しました", MsgBoxStyle.OkOnly, m_conFormCaption)
 	End Sub
 

@@ -451,11 +451,11 @@ Partial Friend Class DelayedDamagesCalc
             If File.Exists(Sp) Then
                 ' The read-only flag is cleared first, because File.Copy cannot overwrite a
                 ' read-only file.
-                Dim fFileInfo As FileAttributes = File.GetAttributes(Sp)
+                Dim fFileAttributes As FileAttributes = File.GetAttributes(Sp)
 
-                fFileInfo = (fFileInfo And Not FileAttributes.ReadOnly)
+                fFileAttributes = (fFileAttributes And Not FileAttributes.ReadOnly)
 
-                File.SetAttributes(Sp, fFileInfo)
+                File.SetAttributes(Sp, fFileAttributes)
             End If
 
             'スタイルシートを出力先にxslをコピー

@@ -26,16 +26,16 @@ Partial Friend Class DelayedDamagesCalc
 
         Dim strTmp As String '作業用文字列
         Dim lngInstr As Integer '作業用数字
-        Dim lngYear As Integer
+        Dim lngStart As Integer
         Dim lngEnd As Integer
-        Dim intCntMonth As Short = 0 '月数
+        Dim intCntYear As Short = 0 '年数
         Dim varDate_Date As Date
         Dim intCntDay As Integer '日数
         Dim intDay As Integer
         Dim lngGakusu As Double '額数
-        Dim lngTuki As Double
+        Dim dblZankin As Double
         Dim intMonth As Short
-        Dim intYear As Short
+        Dim intMDays As Short
         Dim intOneYears As Short
         Dim lngTotal_Kin As Double
         Dim lngTotal_Sin As Double
@@ -54,9 +54,9 @@ Partial Friend Class DelayedDamagesCalc
             strTmp = Mid(strTmp, 1, lngInstr - 1)
         End If
         lngGakusu = CDbl(strTmp)
-        lngTuki = CDbl(Me.txt(25).Text) - (CDbl(Me.txt(26).Text) * lngGakusu)
-        lngTuki = CDbl(Me.txt(25).Text) - (CDbl(Me.txt(26).Text) * lngGakusu)
-        If lngTuki > 0 Then
+        dblZankin = CDbl(Me.txt(25).Text) - (CDbl(Me.txt(26).Text) * lngGakusu)
+        dblZankin = CDbl(Me.txt(25).Text) - (CDbl(Me.txt(26).Text) * lngGakusu)
+        If dblZankin > 0 Then
             lngGakusu = lngGakusu + 1
         End If
         ReDim dteDate(0)
@@ -130,15 +130,15 @@ Partial Friend Class DelayedDamagesCalc
             For i = 0 To UBound(m_dteSttDate)
                 ReDim Preserve m_dblGanKin(CInt(i))
                 ReDim Preserve m_dblBenKin(CInt(i))
-                lngTuki = CDbl(Me.txt(25).Text) - (CDbl(Me.txt(26).Text) * i)
-                If lngTuki < 0 Then
+                dblZankin = CDbl(Me.txt(25).Text) - (CDbl(Me.txt(26).Text) * i)
+                If dblZankin < 0 Then
                     m_dblGanKin(CInt(i)) = 0
                     m_dblBenKin(CInt(i)) = 0
-                ElseIf lngTuki < CDbl(Me.txt(26).Text) Then
-                    m_dblGanKin(CInt(i)) = lngTuki
-                    m_dblBenKin(CInt(i)) = lngTuki
+                ElseIf dblZankin < CDbl(Me.txt(26).Text) Then
+                    m_dblGanKin(CInt(i)) = dblZankin
+                    m_dblBenKin(CInt(i)) = dblZankin
                 Else
-                    m_dblGanKin(CInt(i)) = lngTuki
+                    m_dblGanKin(CInt(i)) = dblZankin
                     m_dblBenKin(CInt(i)) = CDbl(Me.txt(26).Text)
                 End If
             Next i
@@ -146,9 +146,9 @@ Partial Friend Class DelayedDamagesCalc
             ' whole remaining balance as its payment and the last period is zeroed. For example,
             ' 1,000,000 in 300,000 instalments with only two periods gives 1,000,000 and then 0.
             If UBound(m_dteSttDate) > 0 And UBound(m_dteSttDate) < lngGakusu Then
-                lngTuki = CDbl(Me.txt(25).Text) - (CDbl(Me.txt(26).Text) * (UBound(m_dteSttDate) - 1))
-                m_dblGanKin(UBound(m_dteSttDate) - 1) = lngTuki
-                m_dblBenKin(UBound(m_dteSttDate) - 1) = lngTuki
+                dblZankin = CDbl(Me.txt(25).Text) - (CDbl(Me.txt(26).Text) * (UBound(m_dteSttDate) - 1))
+                m_dblGanKin(UBound(m_dteSttDate) - 1) = dblZankin
+                m_dblBenKin(UBound(m_dteSttDate) - 1) = dblZankin
                 m_dblGanKin(UBound(m_dteSttDate)) = 0
                 m_dblBenKin(UBound(m_dteSttDate)) = 0
             End If
@@ -163,13 +163,13 @@ Partial Friend Class DelayedDamagesCalc
 
         '各分割日付の日数及び月数取得
         For i = 0 To UBound(m_dteSttDate)
-            sub_GetCntYearDay(m_dteSttDate(CInt(i)), m_dteEndDate(CInt(i)), intCntMonth, intCntDay)
+            sub_GetCntYearDay(m_dteSttDate(CInt(i)), m_dteEndDate(CInt(i)), intCntYear, intCntDay)
             intOneYears = fnc_GetOneYearDays(m_dteEndDate(CInt(i)), intCntDay)
             If opnBtn1(0).Checked = True Then
-                dblRisoku = m_dblGanKin(CInt(i)) * (CDbl(Me.txt(27).Text) / 100) * (intCntMonth + intCntDay / intOneYears)
+                dblRisoku = m_dblGanKin(CInt(i)) * (CDbl(Me.txt(27).Text) / 100) * (intCntYear + intCntDay / intOneYears)
             ElseIf opnBtn1(1).Checked = True Then
-                sub_GetCntMonthDay(m_dteSttDate(CInt(i)), m_dteEndDate(CInt(i)), intMonth, intDay, intYear)
-                dblRisoku = m_dblGanKin(CInt(i)) * (CDbl(Me.txt(27).Text) / 100) * (intMonth + intDay / intYear)
+                sub_GetCntMonthDay(m_dteSttDate(CInt(i)), m_dteEndDate(CInt(i)), intMonth, intDay, intMDays)
+                dblRisoku = m_dblGanKin(CInt(i)) * (CDbl(Me.txt(27).Text) / 100) * (intMonth + intDay / intMDays)
             ElseIf opnBtn1(2).Checked = True Then
                 ' The + 1 counts both the start and the end day.
                 intDay = DateDiff(DateInterval.Day, m_dteSttDate(CInt(i)), m_dteEndDate(CInt(i))) + 1
@@ -178,10 +178,10 @@ Partial Friend Class DelayedDamagesCalc
                 dblRisoku = m_dblGanKin(CInt(i)) * CDbl(Me.txt(27).Text) * intDay / 10000
             End If
             If opnBtn1(3).Checked = True Then
-                dblDemand = m_dblSonKin(CInt(i)) * (CDbl(Me.txt(28).Text) / 100) * (intCntMonth + intCntDay / intOneYears)
+                dblDemand = m_dblSonKin(CInt(i)) * (CDbl(Me.txt(28).Text) / 100) * (intCntYear + intCntDay / intOneYears)
             ElseIf opnBtn1(4).Checked = True Then
-                sub_GetCntMonthDay(m_dteSttDate(CInt(i)), m_dteEndDate(CInt(i)), intMonth, intDay, intYear)
-                dblDemand = m_dblSonKin(CInt(i)) * (CDbl(Me.txt(28).Text) / 100) * (intMonth + intDay / intYear)
+                sub_GetCntMonthDay(m_dteSttDate(CInt(i)), m_dteEndDate(CInt(i)), intMonth, intDay, intMDays)
+                dblDemand = m_dblSonKin(CInt(i)) * (CDbl(Me.txt(28).Text) / 100) * (intMonth + intDay / intMDays)
             ElseIf opnBtn1(5).Checked = True Then
                 intDay = DateDiff(DateInterval.Day, m_dteSttDate(CInt(i)), m_dteEndDate(CInt(i))) + 1
                 dblDemand = m_dblSonKin(CInt(i)) * CDbl(Me.txt(28).Text) * intDay / 10000
@@ -229,7 +229,7 @@ Partial Friend Class DelayedDamagesCalc
                 End If
 
                 .Col = 6
-                grd(1).Item(.Row, .Col) = intCntMonth
+                grd(1).Item(.Row, .Col) = intCntYear
                 .Cols(.Col).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.RightBottom
                 .Col = 7
                 grd(1).Item(.Row, .Col) = intCntDay
@@ -252,29 +252,29 @@ Partial Friend Class DelayedDamagesCalc
         ' The first pair of labels spans from the first start to the end of the second-to-last
         ' period. With a single period it spans that one period.
         If UBound(m_dteSttDate) > 0 Then
-            lngYear = 0
+            lngStart = 0
             lngEnd = UBound(m_dteSttDate) - 1
         Else
-            lngYear = 0
+            lngStart = 0
             lngEnd = 0
         End If
 
         '利息及び損害金日数算出
-        sub_GetCntYearDay(m_dteSttDate(lngYear), m_dteEndDate(lngEnd), intCntMonth, intCntDay)
-        lbl_out(0).Text = CStr(intCntMonth)
+        sub_GetCntYearDay(m_dteSttDate(lngStart), m_dteEndDate(lngEnd), intCntYear, intCntDay)
+        lbl_out(0).Text = CStr(intCntYear)
         lbl_out(1).Text = intCntDay
         ' The second pair of labels spans from the second period to the final end date. With a
         ' single period it is 0.
         If UBound(m_dteSttDate) > 0 Then
-            lngYear = 1
+            lngStart = 1
             lngEnd = UBound(m_dteSttDate)
-            sub_GetCntYearDay(m_dteSttDate(lngYear), m_dteEndDate(lngEnd), intCntMonth, intCntDay)
+            sub_GetCntYearDay(m_dteSttDate(lngStart), m_dteEndDate(lngEnd), intCntYear, intCntDay)
         Else
-            intCntMonth = 0
+            intCntYear = 0
             intCntDay = 0
         End If
 
-        lbl_out(2).Text = CStr(intCntMonth)
+        lbl_out(2).Text = CStr(intCntYear)
         lbl_out(3).Text = intCntDay
 
         lbl_out(4).Text = "\" & fnc_Fmt(txt(25).Text, 0)

@@ -45,7 +45,7 @@ Partial Class DelayedDamagesCalc
 	'画面の値を初期化する
 	Private Sub sub_Form_Init()
 		Dim lngLoopCnt As Integer
-		Dim intForms As Short 'シートから読み込む
+		Dim intIdx As Short
 		Dim clsFormControl As New FormControl
 
 		Dim vntCaption(11) As String
@@ -243,9 +243,9 @@ Partial Class DelayedDamagesCalc
 				.Items.Clear()
 				' The eras are added newest first, so index 0 is the last entry of ga_strGengo and
 				' SelectedIndex = 0 below selects that newest era.
-				For intForms = UBound(ga_strGengo) To 0 Step -1
-					.Items.Add(ga_strGengo(intForms))
-				Next intForms
+				For intIdx = UBound(ga_strGengo) To 0 Step -1
+					.Items.Add(ga_strGengo(intIdx))
+				Next intIdx
 				.SelectedIndex = 0
 			End With
 		Next lngLoopCnt

@@ -22,7 +22,7 @@ Partial Friend Class DelayedDamagesCalc
         Dim strBuff As String
         Dim strCalcSettime As String
         Dim strEndTime As String
-        Dim nwkGayk As Double
+        Dim nwkIGak As Double
         Dim nwkKessai As Double
         Dim i As Short
         Dim j As Short
@@ -31,13 +31,13 @@ Partial Friend Class DelayedDamagesCalc
         Dim intWork1 As Integer
         Dim nwkSYear() As Double
         Dim nwkIYear() As Double
-        Dim wIntTemp1() As Short
-        Dim wIntTemp2() As Short
+        Dim wIntIKbn() As Short
+        Dim wIntSKbn() As Short
         Dim intCntYear As Short
-        Dim intTemp4 As Short
-        Dim intOneYear As Integer
-        Dim intTemp1 As Short
-        Dim intTemp3 As Short
+        Dim intCntMonth As Short
+        Dim intCntYearDay As Integer
+        Dim intOneYears As Short
+        Dim intCntMDays As Short
         Dim nwkTotalIGak As Double
         Dim nwkTotalKessaiGak As Double
 
@@ -86,7 +86,7 @@ Partial Friend Class DelayedDamagesCalc
                 ReDim Preserve m_dteSttDate(idx - 1) : ReDim Preserve m_dteEndDate(idx - 1) : ReDim Preserve m_dblGanKin(idx - 1) 'Add at H22.04.28
                 ReDim Preserve m_dblBenKin(idx - 1) : ReDim Preserve m_dblSonKin(idx - 1) : ReDim Preserve nwkIYear(idx - 1)   'Add at H22.04.28
                 ReDim Preserve nwkSYear(idx - 1)   'Add at H22.04.28
-                ReDim Preserve wIntTemp1(idx - 1) : ReDim Preserve wIntTemp2(idx - 1)   'Add at H22.04.28
+                ReDim Preserve wIntIKbn(idx - 1) : ReDim Preserve wIntSKbn(idx - 1)   'Add at H22.04.28
 
                 .Row = idx
                 .Col = 0                           '計算開始日の設定
@@ -124,9 +124,9 @@ Partial Friend Class DelayedDamagesCalc
                 .Col = 4
                 nwkSYear(idx - 1) = grd(1).Item(.Row, .Col)    'Changed at H21.10.30
                 .Col = 10
-                wIntTemp1(idx - 1) = grd(1).Item(.Row, .Col)    'Changed at H22.04.28
+                wIntIKbn(idx - 1) = grd(1).Item(.Row, .Col)    'Changed at H22.04.28
                 .Col = 11
-                wIntTemp2(idx - 1) = grd(1).Item(.Row, .Col)    'Changed at H22.04.28
+                wIntSKbn(idx - 1) = grd(1).Item(.Row, .Col)    'Changed at H22.04.28
             Next idx
 
             'Changed at H10.12.28
@@ -137,7 +137,7 @@ Partial Friend Class DelayedDamagesCalc
             ' row for the final period.
             ReDim Preserve m_dblBenKin(idx - 1) : ReDim Preserve m_dblSonKin(idx - 1) : ReDim Preserve nwkIYear(idx - 1)   'Add at H22.04.28
             ReDim Preserve nwkSYear(idx - 1)   'Add at H22.04.28
-            ReDim Preserve wIntTemp1(idx - 1) : ReDim Preserve wIntTemp2(idx - 1)   'Add at H22.04.28
+            ReDim Preserve wIntIKbn(idx - 1) : ReDim Preserve wIntSKbn(idx - 1)   'Add at H22.04.28
 
             ' The final period starts the day after the last row's end date and runs to the offer
             ' date.
@@ -157,43 +157,43 @@ Partial Friend Class DelayedDamagesCalc
             ' If none is checked, the new slot stays 0, and a damages code of 0 gives no damages.
             For intWork1 = 0 To 2
                 If opnBtn1(intWork1).Checked = True Then
-                    wIntTemp1(idx - 1) = intWork1 : Exit For
+                    wIntIKbn(idx - 1) = intWork1 : Exit For
                 End If
             Next intWork1
 
             For intWork1 = 3 To opnBtn1.UBound                   '日日計算
                 If opnBtn1(intWork1).Checked = True Then
-                    wIntTemp2(idx - 1) = intWork1   'Changed at H14.5.15
+                    wIntSKbn(idx - 1) = intWork1   'Changed at H14.5.15
                     Exit For
                 End If
             Next intWork1
 
             For idx = 0 To UBound(m_dteSttDate)
-                Call sub_GetCntYearDay(m_dteSttDate(idx), m_dteEndDate(idx), intCntYear, intOneYear)
+                Call sub_GetCntYearDay(m_dteSttDate(idx), m_dteEndDate(idx), intCntYear, intCntYearDay)
 
                 ' Year method: amount = base × rate / 100 × (whole years + leftover days /
-                ' intTemp1). For example, 1,000,000 at 5 over 2 years and 73 days, with 365 as
-                ' intTemp1, gives 110,000.
-                intTemp1 = fnc_GetOneYearDays(m_dteEndDate(idx), intOneYear)
+                ' intOneYears). For example, 1,000,000 at 5 over 2 years and 73 days, with 365 as
+                ' intOneYears, gives 110,000.
+                intOneYears = fnc_GetOneYearDays(m_dteEndDate(idx), intCntYearDay)
 
                 '[遅延年月計算]
-                If wIntTemp1(idx) = 0 Then     '[遅延年月計算]
+                If wIntIKbn(idx) = 0 Then     '[遅延年月計算]
 
                     '遅延損害年月の計算
-                    nwkGayk =
+                    nwkIGak =
                         m_dblGanKin(idx) _
                           * (nwkIYear(idx) / 100#) _
-                              * (intCntYear + intOneYear / intTemp1)
+                              * (intCntYear + intCntYearDay / intOneYears)
 
-                ElseIf wIntTemp1(idx) = 1 Then  '[遅延月日計算]
+                ElseIf wIntIKbn(idx) = 1 Then  '[遅延月日計算]
                     '遅延月日の計算
-                    Call sub_GetCntMonthDay(m_dteSttDate(idx), m_dteEndDate(idx), intTemp4, intCntDay, intTemp3)
+                    Call sub_GetCntMonthDay(m_dteSttDate(idx), m_dteEndDate(idx), intCntMonth, intCntDay, intCntMDays)
 
-                    nwkGayk =
+                    nwkIGak =
                         m_dblGanKin(idx) _
                           * (nwkIYear(idx) / 100#) _
-                              * (intTemp4 + intCntDay / intTemp3)
-                ElseIf wIntTemp1(idx) = 2 Then  '[遅延日数計算]
+                              * (intCntMonth + intCntDay / intCntMDays)
+                ElseIf wIntIKbn(idx) = 2 Then  '[遅延日数計算]
                     ' The day count includes both the start and end dates, so 1 April to 30 April
                     ' counts 30.
                     intCntDay = _
@@ -201,34 +201,34 @@ Partial Friend Class DelayedDamagesCalc
                                  m_dteEndDate(idx), , ) + 1
                     ' The rate times the days is divided by 10000. For example, 1,000,000 × 5 × 30
                     ' / 10000 = 15,000.
-                    nwkGayk = _
+                    nwkIGak = _
                         CDbl(m_dblGanKin(idx)) _
                             * CDbl(nwkIYear(idx)) _
                                 * CDbl(intCntDay) / 10000#     'Changed at H9.5.26
                 End If
 
-                If wIntTemp2(idx) = 3 Then       '損害金年月計算
+                If wIntSKbn(idx) = 3 Then       '損害金年月計算
 
                     nwkKessai =
                         CDbl(m_dblSonKin(idx)) _
                           * (CDbl(nwkSYear(idx)) / 100#) _
-                              * (intCntYear + intOneYear / intTemp1)
+                              * (intCntYear + intCntYearDay / intOneYears)
 
-                ElseIf wIntTemp2(idx) = 4 Then   '損害金月日計算
+                ElseIf wIntSKbn(idx) = 4 Then   '損害金月日計算
 
-                    ' This call overwrites intTemp4, intCntDay and intTemp3 as set in the delay
+                    ' This call overwrites intCntMonth, intCntDay and intCntMDays as set in the delay
                     ' branch.
                     Call sub_GetCntMonthDay(m_dteSttDate(idx), _
                                             m_dteEndDate(idx), _
-                                            intTemp4, _
+                                            intCntMonth, _
                                             intCntDay, _
-                                            intTemp3)
+                                            intCntMDays)
                     nwkKessai =
                         CDbl(m_dblSonKin(idx)) _
                           * (CDbl(nwkSYear(idx)) / 100#) _
-                              * (intTemp4 + intCntDay / intTemp3)
+                              * (intCntMonth + intCntDay / intCntMDays)
 
-                ElseIf wIntTemp2(idx) = 5 Then  '損害金日数計算
+                ElseIf wIntSKbn(idx) = 5 Then  '損害金日数計算
                     intCntDay = _
                         DateDiff(DateInterval.Day, m_dteSttDate(idx), _
                                                       m_dteEndDate(idx), , ) + 1
@@ -280,14 +280,14 @@ Partial Friend Class DelayedDamagesCalc
                 'Add H24 2012/07/03
                 .Cols(.Col).TextAlign = TextAlignEnum.RightBottom
                 .Col = 7
-                grd(1).Item(.Row, .Col) = intOneYear
+                grd(1).Item(.Row, .Col) = intCntYearDay
                 'Add H24 2012/07/03
                 .Cols(.Col).TextAlign = TextAlignEnum.RightBottom
 
                 .Col = 8
                 ' The totals add the same rounded values shown here, so they match the column
                 ' sums.
-                grd(1).Item(.Row, .Col) = "\" & fnc_Fmt(fnc_Round(nwkGayk, 5), 0) '月日または日数計算
+                grd(1).Item(.Row, .Col) = "\" & fnc_Fmt(fnc_Round(nwkIGak, 5), 0) '月日または日数計算
                 'Add H24 2012/07/03
                 .Cols(.Col).TextAlign = TextAlignEnum.RightBottom
                 .Col = 9
@@ -297,13 +297,13 @@ Partial Friend Class DelayedDamagesCalc
                 .Col = 10
                 ' The method codes are written back so that a later run reads each row's method
                 ' from columns 10 and 11.
-                grd(1).Item(.Row, .Col) = wIntTemp1(idx)
+                grd(1).Item(.Row, .Col) = wIntIKbn(idx)
                 .Col = 11
-                grd(1).Item(.Row, .Col) = wIntTemp2(idx)
+                grd(1).Item(.Row, .Col) = wIntSKbn(idx)
 
                 '遅延損害金年月日　Changed at H14.4.21
                 'Add H24 2012/07/03
-                nwkTotalIGak = nwkTotalIGak + fnc_Round(nwkGayk, 5)
+                nwkTotalIGak = nwkTotalIGak + fnc_Round(nwkIGak, 5)
                 'Add H24 2012/07/03
                 nwkTotalKessaiGak = nwkTotalKessaiGak + fnc_Round(nwkKessai, 5)
             Next idx
@@ -319,18 +319,18 @@ Partial Friend Class DelayedDamagesCalc
             i = 0 : j = 0
         End If
 
-        Call sub_GetCntYearDay(m_dteSttDate(i), m_dteEndDate(j), intCntYear, intOneYear)
+        Call sub_GetCntYearDay(m_dteSttDate(i), m_dteEndDate(j), intCntYear, intCntYearDay)
 
         lbl_out(0).Text = intCntYear
-        lbl_out(1).Text = intOneYear
+        lbl_out(1).Text = intCntYearDay
         If UBound(m_dteSttDate) > 0 Then
             i = 1 : j = UBound(m_dteSttDate)
-            Call sub_GetCntYearDay(m_dteSttDate(i), m_dteEndDate(j), intCntYear, intOneYear)
+            Call sub_GetCntYearDay(m_dteSttDate(i), m_dteEndDate(j), intCntYear, intCntYearDay)
         Else
-            intCntYear = 0 : intOneYear = 0
+            intCntYear = 0 : intCntYearDay = 0
         End If
         lbl_out(2).Text = intCntYear '完納日数
-        lbl_out(3).Text = intOneYear '完納日数
+        lbl_out(3).Text = intCntYearDay '完納日数
 
         lbl_out(4).Text = "\" & fnc_Fmt(txt(25).Text, 0) 'Changed at H18.1.26
         lbl_out(5).Text = "\" & fnc_Fmt(nwkTotalIGak, 0) 'Changed at H18.1.26
