@@ -202,17 +202,17 @@ Module CommonControl
             ' Errors are single digits: "0" unknown era, "1" bad year, "2" bad month, "3" bad day.
             ' An explicit "00" part is an error, while an omitted part is defaulted further down.
             If Mid(strDate, 3, 2) = "00" Then
-                fnc_Reki_Change = CStr(1)
+                fnc_Reki_Change = "1"
                 Exit Function
             Else
                 ln_strWNen = Mid(strDate, 3, 2)
                 If Mid(strDate, 5, 2) = "00" Then
-                    fnc_Reki_Change = CStr(2)
+                    fnc_Reki_Change = "2"
                     Exit Function
                 Else
                     ln_strWTsuki = Mid(strDate, 5, 2)
                     If Mid(strDate, 7, 2) = "00" Then
-                        fnc_Reki_Change = CStr(3)
+                        fnc_Reki_Change = "3"
                         Exit Function
                     Else
                         ln_strWHi = Mid(strDate, 7, 2)
@@ -228,14 +228,14 @@ Module CommonControl
             Next
             ' The loop runs past the end only when no era name matched.
             If ln_intGCode > UBound(ga_strGengo) Then
-                fnc_Reki_Change = CStr(0)
+                fnc_Reki_Change = "0"
                 Exit Function
             End If
             ' The newest era has no range entry and so no upper year limit.
             If ln_intGuide <> UBound(ga_strGengo) Then
                 ' Both sides are two-digit strings, so text order matches numeric order.
                 If ln_strWNen > Left(ga_strHani(ln_intGuide), 2) Then
-                    fnc_Reki_Change = CStr(1)
+                    fnc_Reki_Change = "1"
                     Exit Function
                 End If
             End If
@@ -243,7 +243,7 @@ Module CommonControl
             ln_strWareki = CStr(CShort(Left(ga_strSeireki(ln_intGuide), 4)) + CShort(ln_strWNen) - 1)
             If ln_strWTsuki = "" Then ln_strWTsuki = "00"
             If CDbl(ln_strWTsuki) > 12 Then
-                fnc_Reki_Change = CStr(2)
+                fnc_Reki_Change = "2"
                 Exit Function
             End If
 
@@ -254,7 +254,7 @@ Module CommonControl
                     ln_strWTsuki = Mid(ga_strSeireki(ln_intGuide), 5, 2)
                 Else
                     If ln_strWTsuki < Mid(ga_strSeireki(ln_intGuide), 5, 2) Then
-                        fnc_Reki_Change = CStr(2)
+                        fnc_Reki_Change = "2"
                         Exit Function
                     End If
                 End If
@@ -270,7 +270,7 @@ Module CommonControl
                         ' the defaulted month.
                         strDate = strDate & ln_strWTsuki
                     ElseIf ln_strWTsuki > Mid(ga_strHani(ln_intGuide), 3, 2) Then
-                        fnc_Reki_Change = CStr(2)
+                        fnc_Reki_Change = "2"
                         Exit Function
                     End If
                 End If
@@ -285,7 +285,7 @@ Module CommonControl
                         ln_strWHi = Mid(ga_strSeireki(ln_intGuide), 7, 2)
                     Else
                         If ln_strWHi < Mid(ga_strSeireki(ln_intGuide), 7, 2) Then
-                            fnc_Reki_Change = CStr(3)
+                            fnc_Reki_Change = "3"
                             Exit Function
                         End If
                     End If
@@ -301,7 +301,7 @@ Module CommonControl
                         ln_dteEraEnd = DateSerial(ln_strWareki, ln_strWTsuki, CDbl(Mid(ga_strHani(ln_intGuide), 5, 2)) - 1)
                         ln_strWTsuki = VB6.Format(ln_dteEraEnd, "MM") : ln_strWHi = VB6.Format(ln_dteEraEnd, "DD")
                     ElseIf ln_strWHi >= Mid(ga_strHani(ln_intGuide), 5, 2) Then
-                        fnc_Reki_Change = CStr(3)
+                        fnc_Reki_Change = "3"
                         Exit Function
                     End If
                 End If
@@ -311,7 +311,7 @@ Module CommonControl
             ' they are, so an era plus a mid-era year returns yyyy0000.
             If Len(strDate) = 8 Then
                 If IsDate(ln_strWareki & "/" & ln_strWTsuki & "/" & ln_strWHi) = False Then
-                    fnc_Reki_Change = CStr(3)
+                    fnc_Reki_Change = "3"
                     Exit Function
                 End If
             End If

@@ -63,10 +63,8 @@ Partial Friend Class DelayedDamagesCalc
 
 
     Function fnc_GetOneYearDays(ByRef pDate2 As Date, ByRef pDay As Short) As Short
-        Dim wDays As Short
         Dim wDate3 As Date
 
-        wDays = 0
         ' The period starts pDay-1 days before pDate2. The year has 366 days when the next 29
         ' February after that start exists, because DateSerial(y, 2, 29) only stays in February in
         ' a leap year. Example: pDate2 2023-06-10 with pDay 10 starts on 2023-06-01, checks 2024
@@ -85,7 +83,6 @@ Partial Friend Class DelayedDamagesCalc
                 fnc_GetOneYearDays = 365
             End If
         End If
-        wDays = fnc_GetOneYearDays
     End Function
 
     Function fnc_Round(ByRef pAmount As Double, ByRef pPoint As Short) As String
@@ -140,19 +137,9 @@ Partial Friend Class DelayedDamagesCalc
     End Function
 
     Private Function fnc_Check_Ichiritu() As Boolean
-        Dim wResult As Boolean
         Dim wStDay As String
         Dim wEnDay As String
-        Dim wWork As String
-        Dim wDate1 As Double
-        Dim wDate2 As Double
         Dim wDate3 As String
-        Dim wDays As Short     '１年の日数
-        Dim wCnt As Short
-        Dim iRow As Integer
-        Dim iCol As Integer
-
-        wResult = False
 
         Call sub_Ichi_Check()
 
@@ -226,15 +213,12 @@ Partial Friend Class DelayedDamagesCalc
             Exit Function
         End If
 
-        wResult = True
-        fnc_Check_Ichiritu = wResult
+        fnc_Check_Ichiritu = True
 
     End Function
 
     '入力内容を消去するか確認し、消去します。
     Private Sub subcmdButton_Click_07()
-        Dim iCnt As Integer
-
         If MsgBox("入力内容を消去しますか？", MsgBoxStyle.YesNo, m_conFormCaption) = MsgBoxResult.Yes Then
             '初期処理相当
             sub_Form_Init()
@@ -251,9 +235,6 @@ Partial Friend Class DelayedDamagesCalc
 
     '終了を確認して、フォームを閉じる
     Private Sub subcmdButton_Click_11()
-        Dim ErrCode As Integer
-        Dim ErrMessage As String
-
 
         If MsgBox("当機能を終了してよろしいですか？", MsgBoxStyle.YesNo, m_conFormCaption) = MsgBoxResult.Yes Then
             ' This is set before Close so it is already True when the closing events run.

@@ -12,8 +12,6 @@ Partial Friend Class DelayedDamagesCalc
 	''' whatever its CloseReason, including shutdown and Task Manager.
 	''' </summary>
 	Private Sub DelayedDamagesCalc_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-		Dim Cancel As Boolean = eventArgs.Cancel
-		Dim UnloadMode As System.Windows.Forms.CloseReason = eventArgs.CloseReason
 		On Error GoTo Form_QueryUnload_Err
 
         If bFinished = True Then

@@ -26,7 +26,6 @@ Partial Friend Class DelayedDamagesCalc
         xmlDoc = New MSXML2.DOMDocument60()
 
         'PI(XML宣言行)の追加、XMLスタイルシートの関連付け
-        Dim procinst As MSXML2.IXMLDOMProcessingInstruction
 
         ' Indexes follow tree depth: 1 is DOC, 2 is BODY, 3 is TITLE or MAINTXT, and so on down to
         ' 7. Only indexes 1 to 7 are used.
@@ -48,8 +47,8 @@ Partial Friend Class DelayedDamagesCalc
 
         ' The XML declaration goes in first and the stylesheet instruction second. The href is
         ' relative, so it only resolves when the XSL sits in the same folder as the saved XML.
-        procinst = xmlDoc.appendChild(xmlDoc.createProcessingInstruction("xml", "version=""1.0"""))
-        procinst = xmlDoc.appendChild(xmlDoc.createProcessingInstruction("xml-stylesheet", "type=""text/xsl"" href=""Style_Songaikin.xsl"""))
+        xmlDoc.appendChild(xmlDoc.createProcessingInstruction("xml", "version=""1.0"""))
+        xmlDoc.appendChild(xmlDoc.createProcessingInstruction("xml-stylesheet", "type=""text/xsl"" href=""Style_Songaikin.xsl"""))
 
         'ドキュメント要素 DocTemplate の追加、バージョン属性 ：１．０
         xNode(1) = xmlDoc.appendChild(xmlDoc.createNode(MSXML2.DOMNodeType.NODE_ELEMENT, ELM_DOC, ""))

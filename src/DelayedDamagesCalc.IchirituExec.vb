@@ -22,7 +22,7 @@ Partial Friend Class DelayedDamagesCalc
         Dim dblRisoku As Double '利息
         Dim dblDemand As Double '請求損害金額
         Dim dteDate() As Date '分割日付
-        Dim i As Double
+        Dim i As Long
 
         Dim strTmp As String '作業用文字列
         Dim lngInstr As Integer '作業用数字
@@ -55,7 +55,6 @@ Partial Friend Class DelayedDamagesCalc
         End If
         lngGakusu = CDbl(strTmp)
         dblZankin = CDbl(Me.txt(25).Text) - (CDbl(Me.txt(26).Text) * lngGakusu)
-        dblZankin = CDbl(Me.txt(25).Text) - (CDbl(Me.txt(26).Text) * lngGakusu)
         If dblZankin > 0 Then
             lngGakusu = lngGakusu + 1
         End If
@@ -68,25 +67,25 @@ Partial Friend Class DelayedDamagesCalc
                     ' of 2020-04-01 gives 2021-03-31.
                     varDate_Date = DateSerial(VB.Year(dteSttDate) + (i + 1), VB.Month(dteSttDate), VB.Day(dteSttDate) - 1)
                     If varDate_Date >= dteEndDate Then Exit For
-                    ReDim Preserve dteDate(CInt(i))
-                    dteDate(CInt(i)) = varDate_Date
+                    ReDim Preserve dteDate(i)
+                    dteDate(i) = varDate_Date
                 Next
             Else
                 For i = 0 To .Rows.Count - 2
-                    ReDim Preserve dteDate(CInt(i))
+                    ReDim Preserve dteDate(i)
                     .Col = 0
                     .Row = i + 1
                     ' The cell is read as year at characters 1-4, month at 6-7 and day at 9-10.
                     strTmp = Mid(Me.grd(0).Item(.Row, .Col), 1, 4) & Mid(grd(0).Item(.Row, .Col), 6, 2) & Mid(grd(0).Item(.Row, .Col), 9, 2) & "/"
-                    dteDate(CInt(i)) = CommonControl.fnc_Reki_Change(strTmp)
+                    dteDate(i) = CommonControl.fnc_Reki_Change(strTmp)
                 Next
-                Dim k As Double = 0
+                Dim k As Long = 0
                 For i = UBound(dteDate) + 1 To lngGakusu - 1
-                    varDate_Date = DateSerial(VB.Year(dteDate(CInt(k))) + 1, VB.Month(dteDate(CInt(k))), VB.Day(dteDate(CInt(k))))
+                    varDate_Date = DateSerial(VB.Year(dteDate(k)) + 1, VB.Month(dteDate(k)), VB.Day(dteDate(k)))
                     k = k + 1
                     If varDate_Date >= dteEndDate Then Exit For
-                    ReDim Preserve dteDate(CInt(i))
-                    dteDate(CInt(i)) = varDate_Date
+                    ReDim Preserve dteDate(i)
+                    dteDate(i) = varDate_Date
                 Next i
             End If
             .Row = -1
@@ -99,27 +98,27 @@ Partial Friend Class DelayedDamagesCalc
             m_dteEndDate(0) = dteEndDate
         Else
             For i = 0 To UBound(dteDate)
-                ReDim Preserve m_dteSttDate(CInt(i))
-                ReDim Preserve m_dteEndDate(CInt(i))
+                ReDim Preserve m_dteSttDate(i)
+                ReDim Preserve m_dteEndDate(i)
                 If i = 0 Then
-                    m_dteSttDate(CInt(i)) = dteSttDate
-                    m_dteEndDate(CInt(i)) = dteDate(CInt(i))
+                    m_dteSttDate(i) = dteSttDate
+                    m_dteEndDate(i) = dteDate(i)
                 Else
                     ' Each period starts the day after the previous one ends, so no day is counted
                     ' twice.
-                    m_dteSttDate(CInt(i)) = Date.FromOADate(m_dteEndDate(CInt(i) - 1).ToOADate + 1)
-                    m_dteEndDate(CInt(i)) = dteDate(CInt(i))
+                    m_dteSttDate(i) = Date.FromOADate(m_dteEndDate(i - 1).ToOADate + 1)
+                    m_dteEndDate(i) = dteDate(i)
                 End If
             Next i
             ' After the loop, i is one past the last split date. This adds a final period that
             ' runs to the end date, so there is always one more period than there are split dates.
-            ReDim Preserve m_dteSttDate(CInt(i))
-            ReDim Preserve m_dteEndDate(CInt(i))
-            m_dteSttDate(CInt(i)) = Date.FromOADate(m_dteEndDate(CInt(i) - 1).ToOADate + 1)
-            m_dteEndDate(CInt(i)) = dteEndDate
+            ReDim Preserve m_dteSttDate(i)
+            ReDim Preserve m_dteEndDate(i)
+            m_dteSttDate(i) = Date.FromOADate(m_dteEndDate(i - 1).ToOADate + 1)
+            m_dteEndDate(i) = dteEndDate
         End If
-        ReDim m_dblGanKin(CInt(i))
-        ReDim m_dblBenKin(CInt(i))
+        ReDim m_dblGanKin(i)
+        ReDim m_dblBenKin(i)
         If UBound(m_dteSttDate) = 0 Then
             m_dblGanKin(0) = CDbl(Me.txt(25).Text)
             m_dblBenKin(0) = CDbl(Me.txt(25).Text)
@@ -128,18 +127,18 @@ Partial Friend Class DelayedDamagesCalc
             ' one instalment, or the remainder when less than one is left, or 0 once the balance
             ' is negative.
             For i = 0 To UBound(m_dteSttDate)
-                ReDim Preserve m_dblGanKin(CInt(i))
-                ReDim Preserve m_dblBenKin(CInt(i))
+                ReDim Preserve m_dblGanKin(i)
+                ReDim Preserve m_dblBenKin(i)
                 dblZankin = CDbl(Me.txt(25).Text) - (CDbl(Me.txt(26).Text) * i)
                 If dblZankin < 0 Then
-                    m_dblGanKin(CInt(i)) = 0
-                    m_dblBenKin(CInt(i)) = 0
+                    m_dblGanKin(i) = 0
+                    m_dblBenKin(i) = 0
                 ElseIf dblZankin < CDbl(Me.txt(26).Text) Then
-                    m_dblGanKin(CInt(i)) = dblZankin
-                    m_dblBenKin(CInt(i)) = dblZankin
+                    m_dblGanKin(i) = dblZankin
+                    m_dblBenKin(i) = dblZankin
                 Else
-                    m_dblGanKin(CInt(i)) = dblZankin
-                    m_dblBenKin(CInt(i)) = CDbl(Me.txt(26).Text)
+                    m_dblGanKin(i) = dblZankin
+                    m_dblBenKin(i) = CDbl(Me.txt(26).Text)
                 End If
             Next i
             ' When the end date cuts the schedule short, the second-to-last period carries the
@@ -158,33 +157,33 @@ Partial Friend Class DelayedDamagesCalc
         ' base of 600,000.
         ReDim Preserve m_dblSonKin(UBound(m_dblGanKin))
         For i = 0 To UBound(m_dblGanKin)
-            m_dblSonKin(CInt(i)) = CDbl(Me.txt(25).Text) - m_dblGanKin(CInt(i))
+            m_dblSonKin(i) = CDbl(Me.txt(25).Text) - m_dblGanKin(i)
         Next i
 
         '各分割日付の日数及び月数取得
         For i = 0 To UBound(m_dteSttDate)
-            sub_GetCntYearDay(m_dteSttDate(CInt(i)), m_dteEndDate(CInt(i)), intCntYear, intCntDay)
-            intOneYears = fnc_GetOneYearDays(m_dteEndDate(CInt(i)), intCntDay)
+            sub_GetCntYearDay(m_dteSttDate(i), m_dteEndDate(i), intCntYear, intCntDay)
+            intOneYears = fnc_GetOneYearDays(m_dteEndDate(i), intCntDay)
             If opnBtn1(0).Checked = True Then
-                dblRisoku = m_dblGanKin(CInt(i)) * (CDbl(Me.txt(27).Text) / 100) * (intCntYear + intCntDay / intOneYears)
+                dblRisoku = m_dblGanKin(i) * (CDbl(Me.txt(27).Text) / 100) * (intCntYear + intCntDay / intOneYears)
             ElseIf opnBtn1(1).Checked = True Then
-                sub_GetCntMonthDay(m_dteSttDate(CInt(i)), m_dteEndDate(CInt(i)), intMonth, intDay, intMDays)
-                dblRisoku = m_dblGanKin(CInt(i)) * (CDbl(Me.txt(27).Text) / 100) * (intMonth + intDay / intMDays)
+                sub_GetCntMonthDay(m_dteSttDate(i), m_dteEndDate(i), intMonth, intDay, intMDays)
+                dblRisoku = m_dblGanKin(i) * (CDbl(Me.txt(27).Text) / 100) * (intMonth + intDay / intMDays)
             ElseIf opnBtn1(2).Checked = True Then
                 ' The + 1 counts both the start and the end day.
-                intDay = DateDiff(DateInterval.Day, m_dteSttDate(CInt(i)), m_dteEndDate(CInt(i))) + 1
+                intDay = DateDiff(DateInterval.Day, m_dteSttDate(i), m_dteEndDate(i)) + 1
                 ' The per-day method takes the rate per 10,000 per day. For example, 1,000,000 at
                 ' 3 over 30 days gives 9,000.
-                dblRisoku = m_dblGanKin(CInt(i)) * CDbl(Me.txt(27).Text) * intDay / 10000
+                dblRisoku = m_dblGanKin(i) * CDbl(Me.txt(27).Text) * intDay / 10000
             End If
             If opnBtn1(3).Checked = True Then
-                dblDemand = m_dblSonKin(CInt(i)) * (CDbl(Me.txt(28).Text) / 100) * (intCntYear + intCntDay / intOneYears)
+                dblDemand = m_dblSonKin(i) * (CDbl(Me.txt(28).Text) / 100) * (intCntYear + intCntDay / intOneYears)
             ElseIf opnBtn1(4).Checked = True Then
-                sub_GetCntMonthDay(m_dteSttDate(CInt(i)), m_dteEndDate(CInt(i)), intMonth, intDay, intMDays)
-                dblDemand = m_dblSonKin(CInt(i)) * (CDbl(Me.txt(28).Text) / 100) * (intMonth + intDay / intMDays)
+                sub_GetCntMonthDay(m_dteSttDate(i), m_dteEndDate(i), intMonth, intDay, intMDays)
+                dblDemand = m_dblSonKin(i) * (CDbl(Me.txt(28).Text) / 100) * (intMonth + intDay / intMDays)
             ElseIf opnBtn1(5).Checked = True Then
-                intDay = DateDiff(DateInterval.Day, m_dteSttDate(CInt(i)), m_dteEndDate(CInt(i))) + 1
-                dblDemand = m_dblSonKin(CInt(i)) * CDbl(Me.txt(28).Text) * intDay / 10000
+                intDay = DateDiff(DateInterval.Day, m_dteSttDate(i), m_dteEndDate(i)) + 1
+                dblDemand = m_dblSonKin(i) * CDbl(Me.txt(28).Text) * intDay / 10000
             Else
                 dblDemand = 0
             End If
@@ -193,12 +192,12 @@ Partial Friend Class DelayedDamagesCalc
                 .Row = i + 1
                 .Col = 0
                 .Cols(.Col).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.CenterBottom
-                .Item(.Row, .Col) = CommonControl.fnc_ToWareki(VB6.Format(m_dteSttDate(CInt(i)), "YYYYMMDD"), "1")
+                .Item(.Row, .Col) = CommonControl.fnc_ToWareki(VB6.Format(m_dteSttDate(i), "YYYYMMDD"), "1")
                 .Col = 1
                 .Cols(.Col).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.CenterBottom
-                .Item(.Row, .Col) = CommonControl.fnc_ToWareki(VB6.Format(m_dteEndDate(CInt(i)), "YYYYMMDD"), "1")
+                .Item(.Row, .Col) = CommonControl.fnc_ToWareki(VB6.Format(m_dteEndDate(i), "YYYYMMDD"), "1")
                 .Col = 2
-                .Item(.Row, .Col) = "\" & fnc_Fmt(CStr(m_dblGanKin(CInt(i))), 2)
+                .Item(.Row, .Col) = "\" & fnc_Fmt(CStr(m_dblGanKin(i)), 2)
                 .Cols(.Col).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.RightBottom
                 .Col = 3
                 .Item(.Row, .Col) = fnc_Fmt(txt(27).Text, 2)
@@ -207,7 +206,7 @@ Partial Friend Class DelayedDamagesCalc
                 .Item(.Row, .Col) = fnc_Fmt(txt(28).Text, 2)
                 .Cols(.Col).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.RightBottom
                 .Col = 5
-                .Item(.Row, .Col) = "\" & fnc_Fmt(CStr(m_dblBenKin(CInt(i))), 2)
+                .Item(.Row, .Col) = "\" & fnc_Fmt(CStr(m_dblBenKin(i)), 2)
                 .Cols(.Col).TextAlign = C1.Win.C1FlexGrid.TextAlignEnum.RightBottom
                 ' The payment is flagged red when it differs from the regular instalment. On the
                 ' last row this applies only when the payment is nonzero, because a remainder or

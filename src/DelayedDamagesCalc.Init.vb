@@ -48,27 +48,12 @@ Partial Class DelayedDamagesCalc
 		Dim intIdx As Short
 		Dim clsFormControl As New FormControl
 
-		Dim vntCaption(11) As String
-
 		'フォームのキャプションの設定(&バージョン表示)
 		g_strForm_Name = m_conFormCaption
 		Me.Text = g_strForm_Name
 
-		vntCaption(0) = ""
-		vntCaption(1) = ""
-		vntCaption(2) = ""
-		vntCaption(3) = "HTML出力"
-		vntCaption(4) = ""
-		vntCaption(5) = "計算"
-		vntCaption(6) = ""
-		vntCaption(7) = "入力取消"
-		vntCaption(8) = ""
-		vntCaption(9) = ""
-		vntCaption(10) = ""
-		vntCaption(11) = "閉じる"
-
 		'下部フレームセットの設定
-		clsFormControl.sub_FrameSet(CType(Me, Object))
+		clsFormControl.sub_FrameSet(Me)
 
 		'ボタンの色とフォントの設定
 		For lngLoopCnt = 0 To cmdLineBtn.UBound

@@ -155,8 +155,6 @@ EventExitSub:
     End Sub
 
     Private Sub stb_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles stb.SelectedIndexChanged
-        Static intOldTab As Short = stb.SelectedIndex
-
         On Error GoTo stb_Click_Err
 
         Call sub_Form_Init()
@@ -171,7 +169,6 @@ EventExitSub:
         Exit Sub
 stb_Click_Err:
         MsgBox("[stb_Click]でシステムエラーが発生しました", MsgBoxStyle.OkOnly, m_conFormCaption)
-        intOldTab = stb.SelectedIndex
 
     End Sub
     Private Sub stb_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles stb.Enter
@@ -578,9 +575,6 @@ EventExitSub:
     End Function
 
     Private Sub txt_KeyUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles txt.KeyUp
-        Dim KeyCode As Short = eventArgs.KeyCode
-        ' Dividing by &H10000 moves the modifier bits down, so Shift (&H10000) becomes 1.
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         Dim Index As Short = txt.GetIndex(eventSender)
 
         On Error GoTo txt_KeyUp_Err
@@ -612,9 +606,6 @@ txt_KeyUp_Err:
         ' MouseButtons values are bit flags, so dividing by &H100000 maps them to the VB6 codes.
         ' Left (&H100000) gives 1 and Right (&H200000) gives 2.
         Dim Button As Short = eventArgs.Button \ &H100000
-        Dim Shift As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-        Dim x As Single = VB6.PixelsToTwipsX(eventArgs.X)
-        Dim y As Single = VB6.PixelsToTwipsY(eventArgs.Y)
         Dim Index As Short = txt.GetIndex(eventSender)
 
         On Error GoTo txt_MouseDown_Err

@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 
 #Disable Warning BC42105 ' 関数はすべてのコード パスに値を返しません
-#Disable Warning BC42105 ' 関数はすべてのコード パスに値を返しません
 Partial Friend Class DelayedDamagesCalc
     Inherits System.Windows.Forms.Form
 
@@ -29,9 +28,6 @@ Partial Friend Class DelayedDamagesCalc
     End Property
 
     Private Const m_conFormCaption As String = "遅延損害金計算"
-
-#Disable Warning IDE1006 ' 命名スタイル
-#Enable Warning IDE1006 ' 命名スタイル
 
     '*********************************************************************************
     '   処理内容：フォームのアクティブ時処理

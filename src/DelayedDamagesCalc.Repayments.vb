@@ -297,7 +297,7 @@ Partial Friend Class DelayedDamagesCalc
                 .Row = .Rows.Count - 1
                 ' The trailing "/" matches the input form that fnc_DateChk passes to
                 ' fnc_Reki_Change.
-                l_strDefDate = fnc_Reki_Change(CStr(.Item(.Row, .Col) & "/"))
+                l_strDefDate = fnc_Reki_Change(.Item(.Row, .Col) & "/")
                 .Row = -1
                 ' The new period starts the day after the previous row's end date. The start
                 ' fields stay locked because earlier repayments remain.
@@ -410,13 +410,13 @@ Partial Friend Class DelayedDamagesCalc
         ' A one-character result is an error code: 0 era, 1 year, 2 month, 3 day.
         If Len(l_strDefDate) = 1 Then
             Select Case l_strDefDate
-                Case CStr(0)
+                Case "0"
                     MsgBox("年号が正しくありません。" & l_strMSG, MsgBoxStyle.OkOnly, m_conFormCaption) '20220808 グローバル変数の統合
-                Case CStr(1)
+                Case "1"
                     MsgBox("入力した年が正しくありません。" & l_strMSG, MsgBoxStyle.OkOnly, m_conFormCaption) '20220808 グローバル変数の統合
-                Case CStr(2)
+                Case "2"
                     MsgBox("入力した月が正しくありません。" & l_strMSG, MsgBoxStyle.OkOnly, m_conFormCaption) '20220808 グローバル変数の統合
-                Case CStr(3)
+                Case "3"
                     MsgBox("入力した日が正しくありません。" & l_strMSG, MsgBoxStyle.OkOnly, m_conFormCaption) '20220808 グローバル変数の統合
             End Select
             ' The code doubles as a field offset. With base 12, code 2 focuses txt(14), the month,

@@ -55,7 +55,7 @@ Partial Friend Class DelayedDamagesCalc
             .Row = -1
         End With
 
-        strBuff = fnc_Reki_Change((strBuff))   'Changed at H19.7.12
+        strBuff = fnc_Reki_Change(strBuff)   'Changed at H19.7.12
         ' This is a plain string comparison. It orders dates correctly only while both strings
         ' share one fixed-width year-month-day layout. The offer date must be strictly later than
         ' the last end date.
@@ -91,10 +91,10 @@ Partial Friend Class DelayedDamagesCalc
                 .Row = idx
                 .Col = 0                           '計算開始日の設定
                 strCalcSettime = Mid(CStr(grd(1).Item(.Row, .Col)), 1, 4) + Mid(CStr(grd(1).Item(.Row, .Col)), 6, 2) + Mid(CStr(grd(1).Item(.Row, .Col)), 9, 2) + "/"
-                strCalcSettime = fnc_Reki_Change((strCalcSettime))
+                strCalcSettime = fnc_Reki_Change(strCalcSettime)
                 .Col = 1                          '計算終了日の設定
                 strEndTime = Mid(CStr(grd(1).Item(.Row, .Col)), 1, 4) + Mid(CStr(grd(1).Item(.Row, .Col)), 6, 2) + Mid(CStr(grd(1).Item(.Row, .Col)), 9, 2) + "/"
-                strEndTime = fnc_Reki_Change((strEndTime))         '↑end Changed at H11.4.9
+                strEndTime = fnc_Reki_Change(strEndTime)         '↑end Changed at H11.4.9
                 m_dteSttDate(idx - 1) = CDate(strCalcSettime)
                 m_dteEndDate(idx - 1) = CDate(strEndTime)
                 .Col = 2                      '元金計算
@@ -202,16 +202,16 @@ Partial Friend Class DelayedDamagesCalc
                     ' The rate times the days is divided by 10000. For example, 1,000,000 × 5 × 30
                     ' / 10000 = 15,000.
                     nwkIGak = _
-                        CDbl(m_dblGanKin(idx)) _
-                            * CDbl(nwkIYear(idx)) _
-                                * CDbl(intCntDay) / 10000#     'Changed at H9.5.26
+                        m_dblGanKin(idx) _
+                            * nwkIYear(idx) _
+                                * intCntDay / 10000#     'Changed at H9.5.26
                 End If
 
                 If wIntSKbn(idx) = 3 Then       '損害金年月計算
 
                     nwkKessai =
-                        CDbl(m_dblSonKin(idx)) _
-                          * (CDbl(nwkSYear(idx)) / 100#) _
+                        m_dblSonKin(idx) _
+                          * (nwkSYear(idx) / 100#) _
                               * (intCntYear + intCntYearDay / intOneYears)
 
                 ElseIf wIntSKbn(idx) = 4 Then   '損害金月日計算
@@ -224,8 +224,8 @@ Partial Friend Class DelayedDamagesCalc
                                             intCntDay, _
                                             intCntMDays)
                     nwkKessai =
-                        CDbl(m_dblSonKin(idx)) _
-                          * (CDbl(nwkSYear(idx)) / 100#) _
+                        m_dblSonKin(idx) _
+                          * (nwkSYear(idx) / 100#) _
                               * (intCntMonth + intCntDay / intCntMDays)
 
                 ElseIf wIntSKbn(idx) = 5 Then  '損害金日数計算
@@ -233,7 +233,7 @@ Partial Friend Class DelayedDamagesCalc
                         DateDiff(DateInterval.Day, m_dteSttDate(idx), _
                                                       m_dteEndDate(idx), , ) + 1
                     nwkKessai = _
-                        CDbl(m_dblSonKin(idx)) * CDbl(nwkSYear(idx)) * CDbl(intCntDay) / 10000#
+                        m_dblSonKin(idx) * nwkSYear(idx) * intCntDay / 10000#
                 Else
                     nwkKessai = 0
                 End If                                            '↓end Changed at H9.5.26

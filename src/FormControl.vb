@@ -170,7 +170,6 @@ Class FormControl
     Public Sub SetBgBackColor(ByRef ParentsCtrl As Control)
 
         Dim callCtrl As Control = Nothing
-        Dim BackColor As Color = m_roDefaultBgColor
 
         '親コントロールの背景色を標準に設定
         ParentsCtrl.BackColor = m_roDefaultBgColor

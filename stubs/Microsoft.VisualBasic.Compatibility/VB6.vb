@@ -51,16 +51,6 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             Return Y * m_dpiY / 1440
         End Function
 
-        Public Function PixelsToTwipsX(ByVal X As Double) As Double
-            ReadScreenDpi()
-            Return X * 1440 / m_dpiX
-        End Function
-
-        Public Function PixelsToTwipsY(ByVal Y As Double) As Double
-            ReadScreenDpi()
-            Return Y * 1440 / m_dpiY
-        End Function
-
         Public Function FontChangeSize(ByVal CurrentFont As Font, ByVal Size As Single) As Font
             Return New Font(CurrentFont.FontFamily.Name, Size, CurrentFont.Style, CurrentFont.Unit, CurrentFont.GdiCharSet)
         End Function
