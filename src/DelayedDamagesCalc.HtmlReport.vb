@@ -39,9 +39,8 @@ Partial Friend Class DelayedDamagesCalc
 
         Dim save_xml As New SaveFileDialog
 
-        ' Button style 4 is Yes/No. Answering No leaves before any document content or file is
-        ' produced.
-        If MsgBox("HTMLファイルに登録します。よろしいですか？", 4, m_conFormCaption) = MsgBoxResult.No Then
+        ' Answering No leaves before any document content or file is produced.
+        If MsgBox("HTMLファイルに登録します。よろしいですか？", MsgBoxStyle.YesNo, m_conFormCaption) = MsgBoxResult.No Then
             Exit Sub
         End If
 

@@ -58,10 +58,10 @@ Partial Class DelayedDamagesCalc
 		'ボタンの色とフォントの設定
 		For lngLoopCnt = 0 To cmdLineBtn.UBound
 			With cmdLineBtn(lngLoopCnt)
-				.Width = VB6.TwipsToPixelsX(1200)
-				.Height = VB6.TwipsToPixelsY(380)
+				.Width = VB6.TwipsToPixelsX(conCMD_WIDTH2)
+				.Height = VB6.TwipsToPixelsY(conCMD_HEIGHT2)
 				.Font = VB6.FontChangeSize(.Font, 10)
-				.Font = VB6.FontChangeName(.Font, "ＭＳ ゴシック")
+				.Font = VB6.FontChangeName(.Font, conFONT_MSGOTHIC)
 			End With
 		Next lngLoopCnt
 
@@ -72,13 +72,13 @@ Partial Class DelayedDamagesCalc
 					' The label texts depend only on each label's index in the array. Moving a
 					' label in the designer changes which text it shows.
 					Case 1, 5, 10, 14, 18, 22, 34, 37
-						.Text = "年"
+						.Text = m_conLblYY
 					Case 2, 6, 11, 15, 19, 23
-						.Text = "月"
+						.Text = m_conLblMM
 					Case 3, 7, 12, 16, 20, 24, 35, 38
-						.Text = "日"
+						.Text = m_conLblDD
 					Case 30, 32
-						.Text = "％"
+						.Text = m_conLblParsent
 					Case 0
 						.Text = m_conLbl000
 					Case 4
@@ -117,10 +117,10 @@ Partial Class DelayedDamagesCalc
 					Case 42
 						.Text = m_conLbl045
 				End Select
-				.Height = VB6.TwipsToPixelsY(375)
+				.Height = VB6.TwipsToPixelsY(conPlblHeight)
 				.FlatStyle = System.Windows.Forms.FlatStyle.Flat
 				.TextAlign = System.Drawing.ContentAlignment.TopRight
-				.Font = VB6.FontChangeName(.Font, "ＭＳ ゴシック")
+				.Font = VB6.FontChangeName(.Font, conFONT_MSGOTHIC)
 				.Font = VB6.FontChangeSize(.Font, 12)
 			End With
 		Next lngLoopCnt
@@ -128,28 +128,28 @@ Partial Class DelayedDamagesCalc
 		'出力項目の設定
 		For lngLoopCnt = 0 To lbl_out.UBound
 			With lbl_out(lngLoopCnt)
-				.Height = VB6.TwipsToPixelsY(375)
+				.Height = VB6.TwipsToPixelsY(conPlblHeight)
 				.FlatStyle = System.Windows.Forms.FlatStyle.Standard
 				.TextAlign = System.Drawing.ContentAlignment.TopRight
-				.Font = VB6.FontChangeName(.Font, "ＭＳ ゴシック")
+				.Font = VB6.FontChangeName(.Font, conFONT_MSGOTHIC)
 				.Font = VB6.FontChangeSize(.Font, 12)
 				.Text = "" '初期設定
 			End With
 		Next lngLoopCnt
 		'最後に計算した弁済期回数
 		With lbl_cnt(0)
-			.Height = VB6.TwipsToPixelsY(375)
+			.Height = VB6.TwipsToPixelsY(conPlblHeight)
 			.FlatStyle = System.Windows.Forms.FlatStyle.Standard
 			.TextAlign = System.Drawing.ContentAlignment.TopRight
-			.Font = VB6.FontChangeName(.Font, "ＭＳ ゴシック")
+			.Font = VB6.FontChangeName(.Font, conFONT_MSGOTHIC)
 			.Font = VB6.FontChangeSize(.Font, 12)
 		End With
 		'残高表示
 		With lbl_zan
-			.Height = VB6.TwipsToPixelsY(375)
+			.Height = VB6.TwipsToPixelsY(conPlblHeight)
 			.FlatStyle = System.Windows.Forms.FlatStyle.Standard
 			.TextAlign = System.Drawing.ContentAlignment.TopRight
-			.Font = VB6.FontChangeName(.Font, "ＭＳ ゴシック")
+			.Font = VB6.FontChangeName(.Font, conFONT_MSGOTHIC)
 			.Font = VB6.FontChangeSize(.Font, 12)
 			.Text = ""
 		End With
@@ -157,8 +157,8 @@ Partial Class DelayedDamagesCalc
 		'テキストボックスの書式設定
 		For lngLoopCnt = 0 To txt.UBound
 			With txt(lngLoopCnt)
-				.Height = VB6.TwipsToPixelsY(375)
-				.Font = VB6.FontChangeName(.Font, "ＭＳ ゴシック")
+				.Height = VB6.TwipsToPixelsY(conPtxtHeight)
+				.Font = VB6.FontChangeName(.Font, conFONT_MSGOTHIC)
 				.Font = VB6.FontChangeSize(.Font, 12)
 				.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
 				.ImeMode = System.Windows.Forms.ImeMode.Disable
@@ -223,7 +223,7 @@ Partial Class DelayedDamagesCalc
 
 		For lngLoopCnt = 0 To cbo.UBound
 			With cbo(lngLoopCnt)
-				.Font = VB6.FontChangeName(.Font, "ＭＳ ゴシック")
+				.Font = VB6.FontChangeName(.Font, conFONT_MSGOTHIC)
 				.Font = VB6.FontChangeSize(.Font, 12)
 				.Items.Clear()
 				' The eras are added newest first, so index 0 is the last entry of ga_strGengo and
@@ -262,7 +262,7 @@ Partial Class DelayedDamagesCalc
 		'弁済期の設定
 		With Me.grd(0)
 			.Font = VB6.FontChangeSize(.Font, 12)
-			.Font = VB6.FontChangeName(.Font, "ＭＳ ゴシック")
+			.Font = VB6.FontChangeName(.Font, conFONT_MSGOTHIC)
 			.Cols.Fixed = 0
 			.Rows.Fixed = 1
 			.Cols.Count = 1
@@ -315,7 +315,7 @@ Partial Class DelayedDamagesCalc
 
 		With Me.grd(1)
 			.Font = VB6.FontChangeSize(.Font, 12)
-			.Font = VB6.FontChangeName(.Font, "ＭＳ ゴシック")
+			.Font = VB6.FontChangeName(.Font, conFONT_MSGOTHIC)
 			.Cols.Fixed = 0
 			.Rows.Fixed = 1
 			' Columns 10 and 11 have a blank caption and zero width, so they exist but do not

@@ -108,16 +108,16 @@ EventExitSub:
                 ' change of unit resets the rate to 0.
                 Case 0, 1
                     txt.Item(27).Text = "0"
-                    lbl.Item(30).Text = "％"
+                    lbl.Item(30).Text = m_conLblParsent
                 Case 2
                     txt.Item(27).Text = "0"
-                    lbl.Item(30).Text = "銭"
+                    lbl.Item(30).Text = m_conLbl033
                 Case 3, 4
                     txt.Item(28).Text = "0"
-                    lbl.Item(32).Text = "％"
+                    lbl.Item(32).Text = m_conLblParsent
                 Case 5
                     txt.Item(28).Text = "0"
-                    lbl.Item(32).Text = "銭"
+                    lbl.Item(32).Text = m_conLbl033
             End Select
 
             Exit Sub
@@ -526,7 +526,7 @@ EventExitSub:
                         If Len(Mid(.Text, .SelectionStart + .SelectionLength + 1)) <= 2 Then
                             fnc_NumChk = CommonControl.fnc_FilterKey(KeyAscii, "1234567890.", 1)
                         Else
-                            fnc_NumChk = CommonControl.fnc_FilterKey(KeyAscii, "1234567890", 1)
+                            fnc_NumChk = CommonControl.fnc_FilterKey(KeyAscii, conNUMERIC, 1)
                         End If
                     End If
 
@@ -536,7 +536,7 @@ EventExitSub:
                     ElseIf Len(Replace(Mid(.Text, 1, pos - 1), ".", "")) >= intLen And .SelectedText = "," Then
                         fnc_NumChk = CommonControl.fnc_FilterKey(KeyAscii, "", 1)
                     Else
-                        fnc_NumChk = CommonControl.fnc_FilterKey(KeyAscii, "1234567890", 1)
+                        fnc_NumChk = CommonControl.fnc_FilterKey(KeyAscii, conNUMERIC, 1)
                     End If
 
                 ElseIf pos > .SelectionStart Then
@@ -547,7 +547,7 @@ EventExitSub:
                     ElseIf Len(Replace(.Text, ".", "")) - (.SelectionLength - 1) >= intLen Then
                         fnc_NumChk = CommonControl.fnc_FilterKey(KeyAscii, "", 1)
                     Else
-                        fnc_NumChk = CommonControl.fnc_FilterKey(KeyAscii, "1234567890", 1)
+                        fnc_NumChk = CommonControl.fnc_FilterKey(KeyAscii, conNUMERIC, 1)
                     End If
 
                 Else
@@ -558,7 +558,7 @@ EventExitSub:
                     ElseIf Len(Mid(.Text, pos)) >= 3 And .SelectedText = "," Then
                         fnc_NumChk = CommonControl.fnc_FilterKey(KeyAscii, "", 1)
                     Else
-                        fnc_NumChk = CommonControl.fnc_FilterKey(KeyAscii, "1234567890", 1)
+                        fnc_NumChk = CommonControl.fnc_FilterKey(KeyAscii, conNUMERIC, 1)
                     End If
                 End If
             Else
@@ -567,7 +567,7 @@ EventExitSub:
                 If Len(.Text) >= intLen And .SelectionLength = 0 Then
                     fnc_NumChk = CommonControl.fnc_FilterKey(KeyAscii, "", 1)
                 Else
-                    fnc_NumChk = CommonControl.fnc_FilterKey(KeyAscii, "1234567890", 1)
+                    fnc_NumChk = CommonControl.fnc_FilterKey(KeyAscii, conNUMERIC, 1)
                 End If
             End If
         End With

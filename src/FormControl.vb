@@ -6,16 +6,15 @@ Class FormControl
     Public Sub sub_FrameSet(ByRef Yobimoto_form As Object)
 
         With Yobimoto_form
-            ' CONFORM_WIDTH is conFORM_WIDTH, because VB names ignore case. Sizes are twips
-            ' converted to pixels. The form must have a lbl_Fra member.
-            .Width = VB6.TwipsToPixelsX(CONFORM_WIDTH)
+            ' Sizes are twips converted to pixels. The form must have a lbl_Fra member.
+            .Width = VB6.TwipsToPixelsX(conFORM_WIDTH)
             .Height = VB6.TwipsToPixelsY(10100)
 
         End With
 
         With Yobimoto_form.lbl_Fra
             .Top = VB6.TwipsToPixelsY(470)
-            .Left = VB6.TwipsToPixelsX(40)
+            .Left = VB6.TwipsToPixelsX(conFRA_OUT_LEFT)
             ' Top is already in pixels here, so the bottom lands at 9600 twips. Top must be set
             ' first.
             .Height = VB6.TwipsToPixelsY(9600) - .Top
@@ -25,8 +24,8 @@ Class FormControl
 
     Public Function Func_Form_Position(ByRef op_frmMe As System.Windows.Forms.Form)
         With op_frmMe
-            ' 15600 by 10400 twips at the origin; the width equals conFORM_WIDTH.
-            .Width = VB6.TwipsToPixelsX(15600)
+            ' conFORM_WIDTH by 10400 twips at the origin.
+            .Width = VB6.TwipsToPixelsX(conFORM_WIDTH)
             .Height = VB6.TwipsToPixelsY(10400)
             .Top = 0
             .Left = 0

@@ -17,7 +17,7 @@ Module Variable
     Public ga_strHani() As String           '元号範囲の変換データ
 
     ''' <summary>
-    ''' In twips. FormControl refers to it as CONFORM_WIDTH.
+    ''' In twips.
     ''' </summary>
     Public Const conFORM_WIDTH As Short = 15600   'フォーム幅(15600)
     Public Const conFORM_HEIGHT As Short = 11100   'フォーム高さ
